@@ -1,0 +1,64 @@
+Partial Class View
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents txtState As System.Windows.Forms.TextBox
+	Public WithEvents txtCity As System.Windows.Forms.TextBox
+	Public WithEvents txtIdentifier As System.Windows.Forms.TextBox
+	Public WithEvents Line3 As System.Windows.Forms.Label
+	Public WithEvents Label14 As System.Windows.Forms.Label
+	Public WithEvents Label13 As System.Windows.Forms.Label
+	Public WithEvents Label12 As System.Windows.Forms.Label
+	Public WithEvents Label11 As System.Windows.Forms.Label
+	Public WithEvents Label10 As System.Windows.Forms.Label
+	Public WithEvents lblCTY As System.Windows.Forms.Label
+	Public WithEvents lblID As System.Windows.Forms.Label
+	Public WithEvents Label9 As System.Windows.Forms.Label
+	Public WithEvents Label8 As System.Windows.Forms.Label
+	Public WithEvents Label7 As System.Windows.Forms.Label
+	Public WithEvents Label6 As System.Windows.Forms.Label
+	Public WithEvents Label5 As System.Windows.Forms.Label
+	Public WithEvents Label4 As System.Windows.Forms.Label
+	Public WithEvents Label3 As System.Windows.Forms.Label
+	Public WithEvents Label2 As System.Windows.Forms.Label
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents mnuFileArray1 As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+	Public WithEvents mnuFileArray2 As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+	Public WithEvents mnuFileArray3 As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+	Public WithEvents mnuFileArray4 As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+	Public WithEvents mnuFileExitArray1 As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+	Public WithEvents mnuFilAddFBO As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilAddCrewHotel As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilAddPaxHotel As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilAddLimo As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilAddCat As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilAdd As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilDelAP As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents _mnuFileArray2_0 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuFilDelFBO As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilDelCrew As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilDelPax As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilDelLimo As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilDelCat As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilDel As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilAddAP As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuFileArray1_0 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuFilPrint As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents _mnuFileArray3_0 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuFilExit As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents _mnuFileExitArray1_0 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuEdiAP As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents _mnuFileArray4_0 As System.Windows.Forms.ToolStripSeparator
+	Public WithEvents mnuEdiFBO As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuEdiCrew As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuEdiPax As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuEdiLimos As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuEdiCatering As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilSeaID As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilSeaCity As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuFilSearch As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+#End Region
+End Class
