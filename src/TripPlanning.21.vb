@@ -1,4 +1,5 @@
 Imports ADODB
+Imports VB = Microsoft.VisualBasic
 
 Imports System.IO
 
@@ -22,16 +23,16 @@ Partial Public Class TripPlanning 'Trip Planning
         Dim tDate, tDepC, tArrivC, ttot, tPilotS, tPilot As String
 
         ''Date
-        tDate = Right("  " & Str(Leg), 2) & "  " & QPDate(Leg) & " "
+        tDate = VB.Right("  " & Str(Leg), 2) & "  " & QPDate(Leg) & " "
 
         'Departure Information
-        tDepC = Left(DepCity(Leg) & "(" & DepId(Leg) & ")" & Space(20), 20) & " "
+        tDepC = VB.Left(DepCity(Leg) & "(" & DepId(Leg) & ")" & Space(20), 20) & " "
 
         'Depart Time
         tPilotS = tDepC & ETDL(Leg) & PilotDepCh(Leg)
 
         'Arrive Information
-        tArrivC = Left(DestCity(Leg) & "(" & DestId(Leg) & ")" & Space(20), 20) & " "
+        tArrivC = VB.Left(DestCity(Leg) & "(" & DestId(Leg) & ")" & Space(20), 20) & " "
 
         'Arrive Time
         tPilot = tArrivC & ETAL(Leg) & PilotDestCh(Leg) & " "
@@ -48,10 +49,10 @@ Partial Public Class TripPlanning 'Trip Planning
         Dim tArrive As String
 
         'Date/Identifier
-        tDate = Right("  " & Str(Leg), 2) & "    " & QPDate(Leg) & "   " & Left(DepId(Leg) & "  ", 4) & Right("     " & Str(DepZone(Leg)), 5) & "     "
+        tDate = VB.Right("  " & Str(Leg), 2) & "    " & QPDate(Leg) & "   " & VB.Left(DepId(Leg) & "  ", 4) & VB.Right("     " & Str(DepZone(Leg)), 5) & "     "
 
         'Arrival
-        tArrive = Right("   " & WComp(Leg), 3) & "    " & Left(DestId(Leg) & "  ", 4) & Right("     " & Str(DestZone(Leg)), 5) & "   "
+        tArrive = VB.Right("   " & WComp(Leg), 3) & "    " & VB.Left(DestId(Leg) & "  ", 4) & VB.Right("     " & Str(DestZone(Leg)), 5) & "   "
 
         tBurn = LegBurn(Leg) & "   " & LegReserve(Leg) & "     " & DepSRise(Leg) & "/" & DepSSet(Leg)
         Pilot1(Leg) = tDate & tArrive & tBurn

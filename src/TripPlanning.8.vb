@@ -263,6 +263,11 @@ EventExitSub:
         End If
     End Sub
 
+    ' Builds the 5-character date column, e.g. "Mar15", from LegDate(Leg) ("mm/dd").
+    Sub DateFill()
+        QPDate(Leg) = Mon(Val(Microsoft.VisualBasic.Left(LegDate(Leg), 2))) & Microsoft.VisualBasic.Right(LegDate(Leg), 2)
+    End Sub
+
 	Private Sub txtDate_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDate.Leave
 		lblNotes.Text = ""
 	End Sub

@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports ADODB
+Imports VB = Microsoft.VisualBasic
 Partial Friend Class View
 	Inherits System.Windows.Forms.Form
 	
@@ -21,8 +22,8 @@ Partial Friend Class View
 		' Padding to 25 and then cutting with Left caps the value at 25 characters, and RTrim
 		' removes the padding again. A 30-character name keeps its first 25 characters, and "Ritz"
 		' is stored as "Ritz" with no trailing blanks.
-		rsPxHot.Fields("Name").Value = RTrim(Left(txtPHotelName.Text & Space(25), 25))
-		rsPxHot.Fields("PhoneNumber").Value = RTrim(Left(txtPHotelPhone.Text & Space(25), 25))
+		rsPxHot.Fields("Name").Value = RTrim(VB.Left(txtPHotelName.Text & Space(25), 25))
+		rsPxHot.Fields("PhoneNumber").Value = RTrim(VB.Left(txtPHotelPhone.Text & Space(25), 25))
 		
 		rsPxHot.Update()
 		
@@ -538,7 +539,7 @@ Partial Friend Class View
 			If Len(txtCatName.Text) <= 25 Then
                 txtCatPhone.Focus()
             Else
-                txtCatName.Text = Left(txtCatName.Text, 25)
+                txtCatName.Text = VB.Left(txtCatName.Text, 25)
             End If
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -569,7 +570,7 @@ Partial Friend Class View
 					cmdEnterCat.Focus()
 				End If
 			Else
-				txtCatPhone.Text = Left(txtCatPhone.Text, 25)
+				txtCatPhone.Text = VB.Left(txtCatPhone.Text, 25)
 			End If
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -592,7 +593,7 @@ Partial Friend Class View
             If Len(txtCHotelName.Text) <= 25 Then
                 txtCHotelPhone.Focus()
             Else
-                txtCHotelName.Text = Left(txtCHotelName.Text, 25)
+                txtCHotelName.Text = VB.Left(txtCHotelName.Text, 25)
             End If
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -618,7 +619,7 @@ Partial Friend Class View
                     cmdEnterCHot.Focus()
                 End If
             Else
-                txtCHotelPhone.Text = Left(txtCHotelPhone.Text, 25)
+                txtCHotelPhone.Text = VB.Left(txtCHotelPhone.Text, 25)
             End If
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -638,7 +639,7 @@ Partial Friend Class View
 			If Len(txtCity.Text) <= 25 Then
 				txtState.Focus()
 			Else
-				txtCity.Text = Left(txtCity.Text, 25)
+				txtCity.Text = VB.Left(txtCity.Text, 25)
 			End If
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -662,7 +663,7 @@ Partial Friend Class View
 					cmdEnterFBO.Focus()
 				End If
 			Else
-				txtFBOFreq.Text = Left(txtFBOFreq.Text, 7)
+				txtFBOFreq.Text = VB.Left(txtFBOFreq.Text, 7)
 			End If
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -685,7 +686,7 @@ Partial Friend Class View
             If Len(txtFBOName.Text) <= 25 Then
                 txtFBOPhone.Focus()
             Else
-                txtFBOName.Text = Left(txtFBOName.Text, 25)
+                txtFBOName.Text = VB.Left(txtFBOName.Text, 25)
             End If
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -708,7 +709,7 @@ Partial Friend Class View
             If Len(txtFBOPhone.Text) <= 25 Then
                 txtFBOFreq.Focus()
             Else
-                txtFBOPhone.Text = Left(txtFBOPhone.Text, 25)
+                txtFBOPhone.Text = VB.Left(txtFBOPhone.Text, 25)
             End If
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
