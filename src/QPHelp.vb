@@ -152,7 +152,7 @@ Friend Class QPHelp
     Private Sub SaveTZfile()
 
         Dim MyFile As Integer = FreeFile()
-        FileOpen(MyFile, My.Application.Info.DirectoryPath & "\tzones.dat", OpenMode.Output)
+        FileOpen(MyFile, My.Application.Info.DirectoryPath & "\TZONES.DAT", OpenMode.Output)
 
         PrintLine(MyFile, FileData)
 
