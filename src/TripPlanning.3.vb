@@ -288,6 +288,8 @@ Partial Public Class TripPlanning
         mnuEdit.Enabled = False
     End Sub
     Private Sub SelectAllText(ByRef txtTarget As Object)
+        txtTarget.SelectionStart = 0
+        txtTarget.SelectionLength = Len(txtTarget.Text)
     End Sub
     Private Sub SumFormatShow()
         Dim pseparator As String

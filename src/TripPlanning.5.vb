@@ -4,7 +4,7 @@ Partial Public Class TripPlanning
 	Inherits System.Windows.Forms.Form
     Sub QPComps()
         Dim DC, A2, I As Object
-        DC = Int(CDbl(W(WA)))
+        DC = Val(WComp(Leg))
         If DI > NumPoints - 1 Then DI = NumPoints
         GS = TS(DI) + DC
         ET = Int(D1 / GS * 100) / 100

@@ -452,6 +452,48 @@ Partial Public Class TripPlanning
 		End If
 	End Sub
 	
+	Private Sub txtTorL_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTorL.Enter
+		PlanLine = "2"
+		lblNotes.Text = "  ( T = Takeoff time,  L = Landing time )"
+		SelectAllText(txtTorL)
+	End Sub
+	
+	Private Sub txtTorL_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTorL.TextChanged
+		If txtTorL.Text <> UCase(txtTorL.Text) Then txtTorL.Text = UCase(txtTorL.Text)
+	End Sub
+	
+	Private Sub txtTorL_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtTorL.KeyPress
+		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		If KeyAscii = 13 Then
+			KeyAscii = 0
+			' Only T or L is accepted; anything else is cleared and asked again.
+			If txtTorL.Text <> "T" And txtTorL.Text <> "L" Then
+				txtTorL.Text = ""
+				txtTorL.Focus()
+			Else
+				T_L(Leg) = txtTorL.Text
+				If T_L(Leg) = "T" Then
+					lblDate.Text = "Departure Date :"
+					lblTime.Text = "Local Dep. Time :"
+				Else
+					lblDate.Text = "Arrival Date :"
+					lblTime.Text = "Local Arr. Time :"
+				End If
+				txtDate.Enabled = True
+				txtTorL.Enabled = False
+				txtDate.Focus()
+			End If
+		End If
+		eventArgs.KeyChar = Chr(KeyAscii)
+		If KeyAscii = 0 Then
+			eventArgs.Handled = True
+		End If
+	End Sub
+	
+	Private Sub txtTorL_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTorL.Leave
+		lblNotes.Text = ""
+	End Sub
+	
 	Private Sub txtTime_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTime.Enter
 		
 		PlanLine = "4"

@@ -268,6 +268,12 @@ EventExitSub:
         QPDate(Leg) = Mon(Val(Microsoft.VisualBasic.Left(LegDate(Leg), 2))) & Microsoft.VisualBasic.Right(LegDate(Leg), 2)
     End Sub
 
+	Private Sub txtDate_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDate.Enter
+		PlanLine = "3"
+		lblNotes.Text = "  ( Example:  March 15 = 0315 )"
+		SelectAllText(txtDate)
+	End Sub
+
 	Private Sub txtDate_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDate.Leave
 		lblNotes.Text = ""
 	End Sub

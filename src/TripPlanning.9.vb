@@ -149,6 +149,30 @@ Partial Public Class TripPlanning
         If KeyAscii = 0 Then eventArgs.Handled = True
     End Sub
 	
+	Private Sub txtWind_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtWind.Enter
+		PlanLine = "7"
+		lblNotes.Text = "  Enter average wind (+ tail, - head), or Press <Return> to accept."
+		SelectAllText(txtWind)
+	End Sub
+	
+	Private Sub txtWind_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtWind.KeyPress
+		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		If KeyAscii = 13 Then
+			KeyAscii = 0
+			txtFuelReserve.Enabled = True
+			txtWind.Enabled = False
+			txtWind_Leave(txtWind, New System.EventArgs())
+			txtFuelReserve.Focus()
+		End If
+		eventArgs.KeyChar = Chr(KeyAscii)
+		If KeyAscii = 0 Then eventArgs.Handled = True
+	End Sub
+	
+	Private Sub txtWind_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtWind.Leave
+		lblNotes.Text = ""
+		WComp(Leg) = txtWind.Text
+	End Sub
+	
 	Private Sub txtFuelReserve_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFuelReserve.Enter
 		PlanLine = "8"
 		lblNotes.Text = "  Enter new Fuel Reserve, or Press <Return> to accept."
