@@ -116,7 +116,7 @@ Partial Public Class TripPlanning
             If PDefPax(Y) = 1 Then MiscPr = "True"
             If PDefLimo(Y) = 1 Then MiscPr = "True"
             If PDefCat(Y) = 1 Then MiscPr = "True"
-            If LegComments(Y) > "" Then MiscPr = "True"
+            If LegComments(Y) > " " Then MiscPr = "True"
             If MiscPr = "True" Then
                 PrintLine(1, TAB(5), a)
                 PrintLine(1, TAB(5), "Misc: (" & Trim(DestCtSt(Y)) & ")")

@@ -318,6 +318,15 @@ ErrorHandler:
 		lboSummary.Focus()
 	End Sub
 	
+	Private Sub cmdPilPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPilPrint.Click
+		On Error GoTo ErrorHandler
+		Call PilotToQP_Print()
+		Call PrinterRoutine()
+		Exit Sub
+ErrorHandler: 
+		lboPilot.Focus()
+	End Sub
+	
 	Private Sub flbQPAircraft_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles flbQPAircraft.DoubleClick
 		' A double-click records the selection and then acts as if the select button was pressed.
 		SelAC = flbQPAircraft.Items(flbQPAircraft.SelectedIndex)

@@ -150,6 +150,8 @@ Partial Public Class TripPlanning 'Trip Planning
         linesPerPage = ev.MarginBounds.Height / _
            printFont.GetHeight(ev.Graphics)
 
+        ' Mono's print graphics count a display unit as 1/72 inch, where the page bounds are in 1/100 inch.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then ev.Graphics.Transform = New Drawing2D.Matrix(0.72, 0, 0, 0.72, 0, 0)
         While count + 1 < linesPerPage
 
             line = streamToPrint.ReadLine()

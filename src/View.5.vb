@@ -510,6 +510,8 @@ Partial Friend Class View
 		'print each line of the file.  If you want to print with multiple
 		'fonts in a record instead of a line, then change the readline function
 		'loop.
+		' Mono's print graphics count a display unit as 1/72 inch, where the page bounds are in 1/100 inch.
+		If Type.GetType("Mono.Runtime") IsNot Nothing Then ev.Graphics.Transform = New Drawing2D.Matrix(0.72, 0, 0, 0.72, 0, 0)
 		Do While count + 1 < linesPerPage
 			line = streamToPrint.ReadLine()
 			If line Is Nothing Then
