@@ -1,0 +1,99 @@
+' Issue 8: the Help window, the time-zone table's expiry and update, and the route map's address.
+Public Class HelpAndMapTests
+    Private Const Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+
+    Private Shared Function StartPlanner() As TripPlanning
+        ProgramFolder.Reset()
+        Dim forms = PritaDex.My.MyProject.Forms
+        forms.Intro.Show()
+        ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
+        Using New Dialogs()
+            ProgramFolder.Raise(forms.Disc, "cmdDiscYes_Click")
+        End Using
+        Return forms.TripPlanning
+    End Function
+
+    Private Shared Sub Run(target As Object, method As String)
+        target.GetType().GetMethod(method, Flags).Invoke(target, Nothing)
+    End Sub
+
+    <Fact>
+    Sub HelpOpensOnAboutWithItsTextsAndReturnsToPlanning()
+        Dim tp = StartPlanner()
+        ProgramFolder.Raise(tp, "mnuHelp_Click")
+        Dim help = PritaDex.My.MyProject.Forms.QPHelp
+        Assert.True(help.Visible)
+        Assert.False(tp.Visible)
+        Assert.Contains("Planning a trip with PritaDex", help.rtbQPHelp.Text)
+        Assert.Contains("Licence Agreement", help.rtbQPLic.Text)
+        Assert.Equal("12-31-2027", help.lblAboutQP3.Text)
+        Assert.Equal("Sample Aviation Flight Dept.", help.lblQPName.Text)
+        ProgramFolder.Raise(help, "cmdCancelHelp_Click")
+        Assert.True(tp.Visible)
+    End Sub
+
+    <Fact>
+    Sub DoesTZExpireWarnsForAPastDateOnly()
+        Dim tp = StartPlanner()
+        Dim help = PritaDex.My.MyProject.Forms.QPHelp
+        TzExpire = "12-31-2099"
+        Using d As New Dialogs()
+            Run(tp, "DoesTZExpire")
+            Assert.Empty(d.Texts)
+        End Using
+        Assert.Equal("  Your TZ database is current!", help.lblTZMessage.Text)
+        TzExpire = "01-15-2025"
+        Using d As New Dialogs()
+            Run(tp, "DoesTZExpire")
+            Assert.StartsWith("Your Time Zones db expired on 01-15-2025.", Assert.Single(d.Texts))
+        End Using
+        Assert.Equal("  Your TZ database has expired!", help.lblTZMessage.Text)
+        Assert.Equal(Drawing.Color.Red, help.lblTZMessage.ForeColor)
+    End Sub
+
+    <Fact>
+    Sub UpdateTZKeepsTheOldTableAndSavesAndLoadsTheNewOneAsTZONES()
+        Dim tp = StartPlanner()
+        Dim help = PritaDex.My.MyProject.Forms.QPHelp
+        ' The web service's answer, as btnUpdateTZWeb_Click reads it.
+        help.GetType().GetField("FileData", Flags).SetValue(help, "N" & vbCrLf & "C" & vbCrLf & "E" & vbCrLf & vbCrLf & vbCrLf & "06-30-2031" & vbCrLf & vbCrLf & vbCrLf & vbCrLf & "1" & vbCrLf & "C" & vbCrLf & "3.08" & vbCrLf & "11.01" & vbCrLf)
+        Run(help, "BackupOldTZFile")
+        Run(help, "SaveTZfile")
+        Run(help, "LoadTZ")
+        Assert.Equal("06-30-2031", TzExpire)
+        Assert.Equal(1, TZ)
+        Assert.Equal("TZ database is current!", help.lblTZMessage.Text)
+        Assert.Contains("06-30-2031", File.ReadAllText("TZONES.DAT"))
+        Assert.Contains("12-31-2027", File.ReadAllText("tzonesBU.dat"))
+    End Sub
+
+    <Fact>
+    Sub UpdateTZWithNoNameAsksAgainWithoutFetching()
+        Dim tp = StartPlanner()
+        Dim help = PritaDex.My.MyProject.Forms.QPHelp
+        help.txtUpdateCompany.Text = "Sample Aviation"
+        help.txtUpdateEmail.Text = "ops@sample-aviation.example"
+        ProgramFolder.Raise(help, "btnUpdateTZWeb_Click_1")
+        Assert.False(File.Exists("tzonesBU.dat"))
+        Assert.Equal("12-31-2027", TzExpire)
+    End Sub
+
+    <Fact>
+    Sub RouteMapAddressNamesTheLegEtopsAndEngineOutSpeed()
+        ProgramFolder.Reset()
+        DepId(2) = "KDEN" : DestId(2) = "KLAX" : NumLegs = 2 : MapLeg = "2"
+        Dim map = PritaDex.My.MyProject.Forms.QPRoutes
+        Dim url = map.GetType().GetField("Url", Flags)
+        map.txtEngOut.Text = "700"
+        ProgramFolder.Raise(map, "btnDisplayRoute_Click")
+        Assert.Equal("360", map.txtEngOut.Text)
+        Assert.Null(url.GetValue(map))
+        map.RadioButton3.Checked = True
+        map.txtEngOut.Text = "250"
+        Try
+            Run(map, "DisplayRoute")
+        Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is Net.WebException
+        End Try
+        Assert.Equal("http://www.gcmap.com/map?P=KDEN-KLAX&E=120&PATH-COLOR=green&MS=wls&MR=50&MX=450x300&PM=*&PW=3&EV=250&EU=kts", url.GetValue(map))
+    End Sub
+End Class
