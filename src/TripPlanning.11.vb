@@ -97,6 +97,7 @@ Partial Public Class TripPlanning
 
         ' Populate the hotels menu, if there are any
         Me.cboCrewHotels.Items.Clear()
+        intSel = 0
         Try
             Dim sSQL1 As Object
             Dim sHName1, sHName As Object
@@ -133,6 +134,7 @@ Partial Public Class TripPlanning
 
         ' Populate the PAX hotels menu, if there are any
         Me.cboPaxHotels.Items.Clear()
+        intSel = 0
         Try
             Dim sSQL1 As Object
             Dim sHName1, sHName As Object
@@ -167,6 +169,7 @@ Partial Public Class TripPlanning
 
         ' Populate the Limo menu, if there are any
         Me.cboLimos.Items.Clear()
+        intSel = 0
         Try
             Dim rsLimos As Object = New ADODB.Recordset
             Dim strLimo, strLimo1, sLimo As Object
@@ -204,6 +207,7 @@ Partial Public Class TripPlanning
 
         ' Populate the Catering menu, if there are any
         Me.cboCatering.Items.Clear()
+        intSel = 0
         Try
             Dim sCCompany, sCPhone, cCompany As Object
             Dim rsCatering As Object = New ADODB.Recordset

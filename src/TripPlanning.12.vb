@@ -238,6 +238,39 @@ L0:
         mnuHelp.Enabled = True
         cmdContinuePlanning.Focus()
 	End Sub
+
+    Private Sub cmdEnterComments_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdEnterComments.Click
+        MenuDisable()
+        lboQP.Enabled = False
+        cmdContinuePlanning.Enabled = False
+        cmdExitQP.Enabled = False
+        frameLegComments.Visible = True
+        txtLegComments.Text = LegComments(EditLeg)
+        txtLegComments.Focus()
+    End Sub
+
+    Private Sub cmdSaveComments_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSaveComments.Click
+        ' EditLeg is the leg selected in the leg list, which the list also selects after a leg is entered.
+        LegComments(EditLeg) = txtLegComments.Text
+        cmdCancelComments_Click(cmdCancelComments, New System.EventArgs())
+    End Sub
+
+    Private Sub cmdEraseComments_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdEraseComments.Click
+        txtLegComments.Text = ""
+        cmdSaveComments_Click(cmdSaveComments, New System.EventArgs())
+    End Sub
+
+    Private Sub txtLegComments_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtLegComments.KeyPress
+        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        If KeyAscii = 13 Then
+            KeyAscii = 0
+            cmdSaveComments.Focus()
+        End If
+        eventArgs.KeyChar = Chr(KeyAscii)
+        If KeyAscii = 0 Then
+            eventArgs.Handled = True
+        End If
+    End Sub
 	
     Private Sub cmdCancelFRes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancelFRes.Click
         frameChFRes.Visible = False

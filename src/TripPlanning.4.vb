@@ -75,9 +75,11 @@ Partial Public Class TripPlanning
 		DisablePln2()
 		DisableCBOs()
 		If IIDD = "Departure" Then
+			DepartureFBO(Leg) = DFBO : DepFBO(Leg) = txtFBOName + "  " + txtFBOPhone
 			txtDestID.Enabled = True
 			txtDestID.Focus()
 		Else
+			DestFBO(Leg) = txtFBOName + "  " + txtFBOPhone
 			txtWind.Enabled = True
 			txtWind.Focus()
 		End If
@@ -154,6 +156,93 @@ Partial Public Class TripPlanning
 		framePilotComments.Visible = False
 		framePilot.Visible = False
 		
+	End Sub
+	
+	Private Sub cmdPilotFormat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPilotFormat.Click
+		
+		DefaultFormat = "Pilot"
+		PilotFormatShow()
+		cmdSumComments.Visible = True
+		frameSumComments.Visible = False
+		frameSummary.Visible = False
+		
+	End Sub
+	
+	Private Sub cmdPilCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPilCancel.Click
+		
+		cmdPExitToPlanPage.Enabled = True
+		cmdSummaryFormat.Enabled = True
+		cmdPSave.Enabled = True
+		cmdPilPrint.Enabled = True
+		framePilotComments.Visible = False
+		cmdPilotComments.Visible = True
+		cmdPExitToPlanPage.Focus()
+		
+	End Sub
+	
+	Private Sub cmdPilotComments_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPilotComments.Click
+		
+		cmdPExitToPlanPage.Enabled = False
+		cmdSummaryFormat.Enabled = False
+		cmdPSave.Enabled = False
+		cmdPilPrint.Enabled = False
+		framePilotComments.Visible = True
+		framePilotComments.Text = "Pilot Comments Leg #" & Str(PLeg)
+		txtPilotComments.Text = LegComments(PLeg)
+		txtPilotComments.Focus()
+		cmdPilotComments.Visible = False
+		
+	End Sub
+	
+	Private Sub cmdPilotComOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPilotComOK.Click
+		
+		cmdPExitToPlanPage.Enabled = True
+		cmdSummaryFormat.Enabled = True
+		cmdPSave.Enabled = True
+		cmdPilPrint.Enabled = True
+		LegComments(PLeg) = txtPilotComments.Text
+		cmdPilotComments.Visible = True
+		framePilotComments.Visible = False
+		lboPilot.Focus()
+		
+	End Sub
+	
+	Private Sub cmdErasePComments_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdErasePComments.Click
+		txtPilotComments.Text = ""
+		cmdPilotComOK_Click(cmdPilotComOK, New System.EventArgs())
+	End Sub
+	
+	Private Sub cmdEraseSComments_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdEraseSComments.Click
+		txtSumComments.Text = ""
+		cmdSumComOK_Click(cmdSumComOK, New System.EventArgs())
+	End Sub
+	
+	Private Sub txtPilotComments_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtPilotComments.KeyPress
+		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		If KeyAscii = 13 Then
+			KeyAscii = 0
+			cmdPilotComOK.Focus()
+		End If
+		eventArgs.KeyChar = Chr(KeyAscii)
+		If KeyAscii = 0 Then
+			eventArgs.Handled = True
+		End If
+	End Sub
+	
+	Private Sub txtSumComments_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSumComments.Enter
+		SelectAllText(txtSumComments)
+	End Sub
+	
+	Private Sub txtSumComments_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSumComments.KeyPress
+		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		If KeyAscii = 13 Then
+			KeyAscii = 0
+			cmdSumComOK.Focus()
+		End If
+		eventArgs.KeyChar = Chr(KeyAscii)
+		If KeyAscii = 0 Then
+			eventArgs.Handled = True
+		End If
 	End Sub
 	Private Sub ContExitEnable()
 		cmdContinuePlanning.Enabled = True

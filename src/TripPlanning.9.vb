@@ -304,13 +304,13 @@ skp:        ' START SKP
             ' END SKP
 
 cmt:        ' START CMT
-            ' Leg has already advanced, so the comments shown belong to the leg just entered (Leg
-            ' - 1).
+            ' Leg has already advanced; the leg just entered (an edited earlier leg too) is the one
+            ' the leg list selected, EditLeg.
             lboQP.Enabled = False
             cmdContinuePlanning.Enabled = False
             cmdExitQP.Enabled = False
             frameLegComments.Visible = True
-            txtLegComments.Text = LegComments(Leg - 1)
+            txtLegComments.Text = LegComments(EditLeg)
             txtLegComments.Focus()
             GoTo END_SUB
             ' END CMT
