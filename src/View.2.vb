@@ -468,6 +468,9 @@ Partial Friend Class View
         strFBOPhone = rsFBOs.Fields("PhoneNumber").Value
         strFBOPhone = Strings.Left(strFBOPhone & Space(25), 25)
         strFreq = rsFBOs.Fields("Freq").Value
+        txtFBOName.Text = rsFBOs.Fields("Name").Value
+        txtFBOPhone.Text = rsFBOs.Fields("PhoneNumber").Value
+        txtFBOFreq.Text = strFreq
         DFBO = strFBOName & " " & strFBOPhone & " " & strFreq
 
         ' Selecting an entry makes it the airport's default. The rewrite is skipped when the
@@ -570,6 +573,8 @@ Partial Friend Class View
 
         varName = rsPaxHotels.Fields("Name").Value
         varPhone = rsPaxHotels.Fields("PhoneNumber").Value
+        txtPHotelName.Text = varName
+        txtPHotelPhone.Text = varPhone
 
         If rsPaxHotels.Fields("Default").Value = False Then
 

@@ -223,6 +223,11 @@ Partial Friend Class View
         txtCTY.Visible = False
         frameAddAP.Visible = False
         SearchID()
+        DataLocked()
+        If Airport = "Found" Then
+            cmdPrevious.Visible = True
+            cmdNext.Visible = True
+        End If
     End Sub
 	
     Private Sub cmdEnterCat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdEnterCat.Click

@@ -548,9 +548,8 @@ Partial Friend Class View
         End If
     End Sub
     Private Sub txtCatName_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCatName.Leave
-        ' An OLE colour with the high bit set names a system colour rather than RGB, so the box
-        ' returns to the system window colour.
-        txtCatName.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        ' The box returns to the system window colour.
+        txtCatName.BackColor = System.Drawing.SystemColors.Window
         End Sub
     Private Sub txtCatPhone_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCatPhone.Enter
         txtCatPhone.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
@@ -580,7 +579,7 @@ Partial Friend Class View
 		
 	End Sub
 	Private Sub txtCatPhone_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCatPhone.Leave
-		txtCatPhone.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		txtCatPhone.BackColor = System.Drawing.SystemColors.Window
 	End Sub
     Private Sub txtCHotelName_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCHotelName.Enter
         txtCHotelName.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
@@ -602,7 +601,7 @@ Partial Friend Class View
         End If
     End Sub
     Private Sub txtCHotelName_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCHotelName.Leave
-        txtCHotelName.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        txtCHotelName.BackColor = System.Drawing.SystemColors.Window
     End Sub
     Private Sub txtCHotelPhone_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCHotelPhone.Enter
         txtCHotelPhone.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
@@ -628,7 +627,7 @@ Partial Friend Class View
         End If
     End Sub
     Private Sub txtCHotelPhone_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtCHotelPhone.Leave
-        txtCHotelPhone.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        txtCHotelPhone.BackColor = System.Drawing.SystemColors.Window
 	End Sub
 	
 	Private Sub txtCity_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtCity.KeyPress
@@ -673,7 +672,7 @@ Partial Friend Class View
         
     End Sub
     Private Sub txtFBOFreq_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtFBOFreq.Leave
-        txtFBOFreq.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        txtFBOFreq.BackColor = System.Drawing.SystemColors.Window
     End Sub
     Private Sub txtFBOName_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtFBOName.Enter
         txtFBOName.BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
@@ -695,7 +694,7 @@ Partial Friend Class View
         End If
     End Sub
     Private Sub txtFBOName_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtFBOName.Leave
-        txtFBOName.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        txtFBOName.BackColor = System.Drawing.SystemColors.Window
     End Sub
 
     Private Sub txtFBOPhone_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtFBOPhone.Enter

@@ -10,9 +10,9 @@ Partial Friend Class View
 	
 	Private Sub txtFBOPhone_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFBOPhone.Leave
 		
-		' The Leave handlers restore the system window background (&H80000005) that the Enter
+		' The Leave handlers restore the system window background that the Enter
 		' handlers replaced with a highlight.
-		txtFBOPhone.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		txtFBOPhone.BackColor = System.Drawing.SystemColors.Window
 		
 	End Sub
 	
@@ -44,7 +44,7 @@ Partial Friend Class View
 	
 	Private Sub txtLimoName_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLimoName.Leave
 
-		txtLimoName.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		txtLimoName.BackColor = System.Drawing.SystemColors.Window
 		
 	End Sub
 	
@@ -79,7 +79,7 @@ Partial Friend Class View
 	
 	Private Sub txtLimoPhone_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLimoPhone.Leave
 
-		txtLimoPhone.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		txtLimoPhone.BackColor = System.Drawing.SystemColors.Window
 		
 	End Sub
 	
@@ -107,7 +107,7 @@ Partial Friend Class View
 	
 	Private Sub txtPHotelName_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPHotelName.Leave
 
-		txtPHotelName.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		txtPHotelName.BackColor = System.Drawing.SystemColors.Window
 		
 	End Sub
 	
@@ -140,7 +140,7 @@ Partial Friend Class View
 	
 	Private Sub txtPHotelPhone_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPHotelPhone.Leave
 
-		txtPHotelPhone.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		txtPHotelPhone.BackColor = System.Drawing.SystemColors.Window
 		
 	End Sub
 	
@@ -280,6 +280,15 @@ Partial Friend Class View
 	End Sub
 	
 	Private Sub txtID_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtID.KeyPress
+		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		If KeyAscii = 13 Then
+			KeyAscii = 0
+			cmdIdentOK_Click(cmdIdentOK, New System.EventArgs())
+		End If
+		eventArgs.KeyChar = Chr(KeyAscii)
+		If KeyAscii = 0 Then
+			eventArgs.Handled = True
+		End If
 	End Sub
 	
 	Private Sub txtIdentifier_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtIdentifier.KeyPress
@@ -386,12 +395,13 @@ Partial Friend Class View
 			' The next record's ID, or the previous one's at EOF, is read before the delete so
 			' that Find can put the cursor on a neighbour after Requery. Example: with IDs 5, 7
 			' and 9 and the cursor on 7, ID becomes 9.
+			rsAirports.MoveNext()
 			If rsAirports.EOF = True Then
 				rsAirports.MovePrevious()
-				ID = rsAirports.Fields("ID").Value
+				rsAirports.MovePrevious()
+				If Not rsAirports.BOF Then ID = rsAirports.Fields("ID").Value
 				rsAirports.MoveNext()
 			Else
-				rsAirports.MoveNext()
 				ID = rsAirports.Fields("ID").Value
 				rsAirports.MovePrevious()
 			End If
@@ -413,7 +423,12 @@ Partial Friend Class View
 			DeleteLimo()
 			Delete = "Airport"
 			DeleteCatering()
-			PopulateControls()
+			If rsAirports.EOF Then
+				CLRmnu()
+				mnuFilSeaID_Click(mnuFilSeaID, New System.EventArgs())
+			Else
+				PopulateControls()
+			End If
 		End If
 		
 	End Sub

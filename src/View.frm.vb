@@ -163,6 +163,7 @@ Partial Friend Class View
         mnuFilDelLimo.Enabled = False
         mnuFilDelCat.Enabled = False
         With rsAirports
+            lngAirportID = rsAirports.Fields("ID").Value
             txtIdentifier.Text = rsAirports.Fields("Ident").Value
             ' Keeps the shown airport's identifier for later search and edit actions.
             SearchEditAirport = Me.rsAirports.Fields("Ident").Value
@@ -213,6 +214,7 @@ Partial Friend Class View
         'clear cboFBOs combo control
         mnuEdiFBO.Enabled = False
         cboFBOs.Items.Clear()
+        ClearFBOs()
         'add records to cboFBOs from rsFBOs
         If rsFBOs.RecordCount > 0 Then
             ' Walking to the last row and back leaves the cursor on the first record before the
@@ -331,6 +333,7 @@ Partial Friend Class View
 
         End Try
         'clear cboPaxHotels combo control
+        mnuEdiPax.Enabled = False
         cboPaxHotels.Items.Clear()
         ClearPaxHotels()
         'add records to cboPaxHotels from rsPaxHotels
@@ -384,6 +387,7 @@ Partial Friend Class View
 
         End Try
         'clear cboLimos combo control
+        mnuEdiLimos.Enabled = False
         cboLimos.Items.Clear()
         ClearLimos()
         'add records to cboLimos from rsLimos
@@ -438,6 +442,7 @@ Partial Friend Class View
 
         End Try
         'clear cboCatering combo control
+        mnuEdiCatering.Enabled = False
         cboCatering.Items.Clear()
         ClearCatering()
         'add records to cboCatering from rsCatering
@@ -477,6 +482,8 @@ Partial Friend Class View
         End If
     End Sub
     Private Sub SelectAllText(ByRef txtTarget As Object)
+        txtTarget.SelectionStart = 0
+        txtTarget.SelectionLength = Len(txtTarget.Text)
     End Sub
     ''' <summary>
     ''' Splits LStr into lines of at most 51 characters in LL, breaking at a blank found up to 15
