@@ -148,42 +148,42 @@ DT04:
         End If
 
         If DT = 5 Then
-            DT = 4.31
-            GoTo DTend
-        Else
-
-        End If
-
-        If DT = 4.99 Then
             DT = 4.3
             GoTo DTend
         Else
 
         End If
 
+        If DT = 4.99 Then
+            DT = 4.29
+            GoTo DTend
+        Else
+
+        End If
+
         If DT = 6 Then
-            DT = 1.31
+            DT = 5.31
             GoTo DTend
         Else
 
         End If
 
         If DT = 5.99 Then
-            DT = 1.3
+            DT = 5.3
             GoTo DTend
         Else
 
         End If
 
         If DT = 7 Then
-            DT = 2.28
+            DT = 6.3
             GoTo DTend
         Else
 
         End If
 
         If DT = 6.99 Then
-            DT = 2.27
+            DT = 6.29
             GoTo DTend
         Else
 

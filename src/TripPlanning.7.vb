@@ -452,8 +452,14 @@ Partial Public Class TripPlanning
 		End If
 	End Sub
 	
+	Private Sub TimerMaxLegs_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TimerMaxLegs.Tick
+		lblMaxLegs.Visible = False
+		TimerMaxLegs.Enabled = False
+	End Sub
+	
 	Private Sub txtTorL_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTorL.Enter
 		PlanLine = "2"
+		cmdBack.Enabled = True
 		lblNotes.Text = "  ( T = Takeoff time,  L = Landing time )"
 		SelectAllText(txtTorL)
 	End Sub
