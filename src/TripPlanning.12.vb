@@ -142,6 +142,7 @@ Partial Public Class TripPlanning
             ' Rounds the distance to the nearest hundred to get the first table index; for example
             ' 350 gives Int(3.5 + 0.5) = 4.
             DI = Int((D1 / 100) + 0.5)
+            If DI > NumPoints - 1 Then DI = NumPoints
             GS = TS(DI) + Val(WComp(Leg))
             ' Time is truncated to hundredths. With TS(4) = 300 and a wind of -20, GS = 280 and ET
             ' = Int(125) / 100 = 1.25.
@@ -207,15 +208,15 @@ L0:
 	
     Private Sub cmdApplyDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApplyDefault.Click
         Dim X As Object
-        Taxi = txtTaxiDefault.Text
         ' Accepts 0 to 60 inclusive. Anything else beeps, clears the box and leaves the frame open
         ' for another entry.
-        If Taxi < 0 Or Taxi > 60 Then
+        If txtTaxiDefault.Text < 0 Or txtTaxiDefault.Text > 60 Then
             Beep()
             txtTaxiDefault.Text = ""
             txtTaxiDefault.Focus()
             Exit Sub
         End If
+        Taxi = txtTaxiDefault.Text
         X = Int((Val(Taxi) / 60 * 10000)) / 10000
         frameTaxiDefault.Visible = False
         MenuEnable()
@@ -223,6 +224,29 @@ L0:
         ContExitEnable()
         cmdContinuePlanning.Focus()
 	End Sub
+
+    ''' <summary>
+    ''' Applies the taxi time as Apply this Session does, then writes QUICKPLN.DAT again in the order
+    ''' Intro_Load reads it, so the next start uses it (Taxi is the sixth field).
+    ''' </summary>
+    Private Sub cmdOKDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOKDefault.Click
+        cmdApplyDefault_Click(cmdApplyDefault, New System.EventArgs())
+        ' A refused entry leaves the frame open and the file unchanged.
+        If frameTaxiDefault.Visible Then Exit Sub
+        FileOpen(1, My.Application.Info.DirectoryPath & "\QUICKPLN.DAT", OpenMode.Output)
+        WriteLine(1, QPName)
+        WriteLine(1, QPAddress)
+        WriteLine(1, QPCity)
+        WriteLine(1, QPPhone)
+        WriteLine(1, SN)
+        WriteLine(1, Val(Taxi))
+        WriteLine(1, Email)
+        WriteLine(1, Var2)
+        WriteLine(1, Var3)
+        WriteLine(1, Var4)
+        WriteLine(1, Var5)
+        FileClose(1)
+    End Sub
 	
     Private Sub cmdCancelComments_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancelComments.Click
         frameLegComments.Visible = False
@@ -328,6 +352,7 @@ L0:
     End Sub
 
     Private Sub cmdFilNamCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdFilNamCancel.Click
+        DFile = ""
         ' "P/S" means the name frame was opened from the pilot or summary page, so only those
         ' buttons are re-enabled and the planning menus stay as they are.
         If SelPage = "P/S" Then
@@ -356,6 +381,23 @@ L0:
         End If
     End Sub
 	
+    Private Sub txtQPFileName_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtQPFileName.Enter
+        SelectAllText(txtQPFileName)
+    End Sub
+
+    Private Sub txtQPFileName_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtQPFileName.KeyPress
+        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        ' Enter does what the frame's O.K. button does.
+        If KeyAscii = 13 Then
+            KeyAscii = 0
+            cmdFilNamOK_Click(cmdFilNamOK, New System.EventArgs())
+        End If
+        eventArgs.KeyChar = Chr(KeyAscii)
+        If KeyAscii = 0 Then
+            eventArgs.Handled = True
+        End If
+    End Sub
+
     Private Sub cmdFilNamOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdFilNamOK.Click
         ' The plan is saved before the formatted pilot or summary output is written. Frmt picks
         ' which one, and any value other than "Pilot" writes the summary.
@@ -405,6 +447,8 @@ L0:
             RetDel = "Retrieve"
             frameQPRetDel.Visible = True
             ' Preselects the first file so the list has a selection when it gets focus.
+            flbQPRetrieve.Refresh()
+            On Error Resume Next '  TO TRAP WHEN BOX DOES NOT POPULATE
             flbQPRetrieve.SelectedIndex = 0
             flbQPRetrieve.Focus()
         ElseIf DFile = "NewFile" Then

@@ -13,7 +13,7 @@ Partial Public Class TripPlanning
 		
 		' Output mode overwrites any existing file of that name. File number 1 must not already be
 		' open.
-		FileOpen(1, txtQPFileName.Text & ".txt", OpenMode.Output)
+		FileOpen(1, UCase(txtQPFileName.Text) & ".txt", OpenMode.Output)
 		PrintLine(1)
 		PrintLine(1)
 		PrintLine(1, TAB(5), TL1)

@@ -29,14 +29,15 @@ Partial Public Class TripPlanning
         ' elements. With no legs, only the count and the trailer are written.
         For CD = 1 To NumLegs
             ' An empty or Nothing comment is written as a single space, so the comment field never
-            ' goes out blank.
+            ' goes out blank. Other fields that can be Nothing get & "", as Write turns Nothing into
+            ' an error text that reads back in place of the value.
             If LegComments(CD) = Nothing Then
                 LegComments(CD) = " "
             End If
-            Write(1, T_L(CD), LegDate(CD), QPDate(CD), DepId(CD), DepZone(CD)) '5
+            Write(1, T_L(CD), LegDate(CD), QPDate(CD) & "", DepId(CD), DepZone(CD)) '5
             Write(1, DepStdZ(CD), DepDayZ(CD), DepZC(CD), DepB11(CD), DepB22(CD)) '5
             Write(1, DestStdZ(CD), DestDayZ(CD), DestZC(CD), DestB11(CD), DestB22(CD)) '5
-            Write(1, WComp(CD), DestId(CD), DestZone(CD), LegBurn(CD), LegReserve(CD)) '5
+            Write(1, WComp(CD) & "", DestId(CD), DestZone(CD), LegBurn(CD), LegReserve(CD)) '5
             Write(1, DepSRise(CD), DepSSet(CD), LegDist(CD), ETDZ(CD), ETDL(CD), PilotDepCh(CD)) '6
             Write(1, DepTm(CD), LndTm(CD)) ' 2
             Write(1, ETE(CD), ETAZ(CD), ETAL(CD), PilotDestCh(CD), LegTot(CD)) '5
@@ -51,11 +52,11 @@ Partial Public Class TripPlanning
             Write(1, QPLeg(CD), Pilot1(CD), Pilot2(CD), SumDepCh(CD), SumDestCh(CD)) ' 5
             Write(1, Summary1(CD), Summary2(CD), Summary3(CD), Summary4(CD)) ' 4
             Write(1, Summary5(CD), Summary6(CD), Summary7(CD)) ' 3
-            Write(1, LegComments(CD), DepartureFBO(CD)) ' 2
+            Write(1, LegComments(CD), DepartureFBO(CD) & "") ' 2
 
-            ' Extra1 to Extra4 are cleared above and written as empty fields on every leg to keep
-            ' the per-leg field count fixed.
-            Write(1, Extra1, Extra2, Extra3, Extra4) ' 4
+            ' The first spare field keeps LegDt, the month.day QPComps2 starts from; Extra2 to Extra4
+            ' are cleared above and written as empty fields to keep the per-leg field count fixed.
+            Write(1, LegDt(CD), Extra2, Extra3, Extra4) ' 4
         Next CD
         Write(1, TotQPDist, TotQPTime, QuickPlnSelAC) ' 3
         ' These five empty values keep the trailer at a fixed length after the totals.
@@ -266,6 +267,7 @@ SkipUp:
 		DisableTP()
 		ContExitDisable()
 		frameACChange.Visible = True
+		flbQPAircraft.Path = My.Application.Info.DirectoryPath
 		' FindStringExact returns -1 when SelAC is not listed, and SelectedIndex -1 leaves nothing
 		' selected.
 		FindAC = flbQPAircraft.FindStringExact((SelAC))

@@ -193,9 +193,9 @@ Partial Public Class TripPlanning
             Input(1, Summary7(Num))
             Input(1, LegComments(Num))
             Input(1, DepartureFBO(Num))
-            ' Extra1 to Extra4 are read once per leg into the same variables, so only the last
-            ' leg's values are kept.
-            Input(1, Extra1)
+            ' LegDt comes back from the first spare field; Extra2 to Extra4 are read once per leg
+            ' into the same variables, so only the last leg's values are kept.
+            Input(1, LegDt(Num))
             Input(1, Extra2)
             Input(1, Extra3)
             Input(1, Extra4)

@@ -217,18 +217,20 @@ Partial Public Class TripPlanning 'Trip Planning
         mnuFilBackup.Text = "Backup data (Last backup: " & Update_Date & ")"
 
         'Copies only those files changed by user input
-        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\Data.mdb",
+        ' The overwrite form of CopyFile: Mono's runtime takes the UIOption forms for a folder copy and
+        ' throws on a file.
+        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\data.mdb",
                     My.Application.Info.DirectoryPath & "\QPBackup\Data.mdb",
-                    FileIO.UIOption.OnlyErrorDialogs, FileIO.UICancelOption.DoNothing)
-        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QPDefAC.dat",
+                    True)
+        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QPDefAC.DAT",
                     My.Application.Info.DirectoryPath & "\QPBackup\QPDefAC.dat",
-                    FileIO.UIOption.OnlyErrorDialogs, FileIO.UICancelOption.DoNothing)
-        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QuickPln.dat",
-                           My.Application.Info.DirectoryPath & "\QPBackup\Quickpln.dat",
-                           FileIO.UIOption.OnlyErrorDialogs, FileIO.UICancelOption.DoNothing)
-        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\TZones.dat",
+                    True)
+        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QUICKPLN.DAT",
+                           My.Application.Info.DirectoryPath & "\QPBackup\QuickPln.dat",
+                           True)
+        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\TZONES.DAT",
                            My.Application.Info.DirectoryPath & "\QPBackup\TZones.dat",
-                           FileIO.UIOption.OnlyErrorDialogs, FileIO.UICancelOption.DoNothing)
+                           True)
 
         str5 = vbNewLine & "Data has been backed up in:" & vbNewLine & vbNewLine
         str5 = str5 & My.Application.Info.DirectoryPath & "\QPBackup\" & vbNewLine & vbNewLine
@@ -247,20 +249,18 @@ Partial Public Class TripPlanning 'Trip Planning
             ' If any copy fails, the ones after it are skipped, but the ones before it have
             ' already overwritten the working files.
             Try
-                ' With DoNothing, a cancelled copy raises no exception, so the success message
-                ' still shows.
                 My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QPBackup\Data.mdb",
-                    My.Application.Info.DirectoryPath & "\Data.mdb",
-                    FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                    My.Application.Info.DirectoryPath & "\data.mdb",
+                    True)
                 My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QPBackup\QPDefAC.dat",
-                    My.Application.Info.DirectoryPath & "\QPDefAC.dat",
-                    FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                    My.Application.Info.DirectoryPath & "\QPDefAC.DAT",
+                    True)
                 My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QPBackup\QuickPln.dat",
-                           My.Application.Info.DirectoryPath & "\Quickpln.dat",
-                           FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                           My.Application.Info.DirectoryPath & "\QUICKPLN.DAT",
+                           True)
                 My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\QPBackup\TZones.dat",
-                           My.Application.Info.DirectoryPath & "\TZones.dat",
-                           FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                           My.Application.Info.DirectoryPath & "\TZONES.DAT",
+                           True)
             Catch ex As Exception
                 myMsg = "An error has occured.  Your Data" & vbNewLine & vbNewLine & " may not be completely restored."
             Finally
