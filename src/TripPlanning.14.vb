@@ -294,6 +294,8 @@ Partial Public Class TripPlanning
 					TT1 = Len(LStr)
 					If TT1 <= MC1 Then
 						Comment(IA1 + 1) = LStr
+						' Cuts at spaces can need one line more than length/60: count the lines used.
+						NumSubSegs = IA1 + 2 - NumLines
 						Exit Sub
 					End If
 					II = 15

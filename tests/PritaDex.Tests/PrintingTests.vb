@@ -3,6 +3,7 @@ Public Class PrintingTests
     ''' <summary>From the splash to the planner, then leg 1 KICT-KDEN on 03/15 at 0900 typed in box by box, crew hotel checked.</summary>
     Private Shared Function PlanOneLeg() As TripPlanning
         ProgramFolder.Reset()
+        Array.Clear(LegComments, 0, LegComments.Length) ' module arrays outlive a test; a fresh start has no comments
         Dim forms = PritaDex.My.MyProject.Forms
         forms.Intro.Show()
         ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
@@ -49,8 +50,9 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
-    Sub FilePrintSummaryWritesTheSummaryItinerary()
+    Sub FilePrintSummaryWritesTheSummaryItineraryWithAllOfAWrappedComment()
         Dim tp = PlanOneLeg()
+        LegComments(1) = "Crew meets passengers in the FBO lobby. Catering to be loaded before 0830; check the de-ice schedule with the line."
         Using New Dialogs(DialogResult.Cancel)
             ProgramFolder.Raise(tp, "mnuFilPriSum_Click")
         End Using
@@ -58,6 +60,7 @@ Public Class PrintingTests
         Assert.Contains("Mar15    Depart: Wichita, KS(KICT) at: 9:00am", printed)
         Assert.Contains("Arrive: Denver, CO(KDEN) at: 9:16am", printed)
         Assert.Contains("Crew Hotel: Gateway Park Inn", printed)
+        Assert.Contains("         loaded before 0830; check the de-ice schedule with the " & vbCrLf & "         line. " & vbCrLf, printed)
     End Sub
 
     <Fact>
