@@ -6,13 +6,7 @@ Public Class AirportEditorTests
 
     ''' <summary>Starts the program (splash, disclaimer, planner) and opens View as File > Airport Data does.</summary>
     Private Function Open() As View
-        ProgramFolder.Reset()
-        forms.Intro.Show()
-        ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
-        Using New Dialogs()
-            ProgramFolder.Raise(forms.Disc, "cmdDiscYes_Click")
-        End Using
-        forms.TripPlanning.mnuVieAirport_Click(Nothing, EventArgs.Empty)
+        ProgramFolder.StartPlanner().mnuVieAirport_Click(Nothing, EventArgs.Empty)
         Return forms.View
     End Function
 

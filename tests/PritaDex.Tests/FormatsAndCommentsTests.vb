@@ -4,15 +4,7 @@ Public Class FormatsAndCommentsTests
 
     ''' <summary>Starts the program as StartTests does and returns the planner.</summary>
     Private Function Start() As TripPlanning
-        ProgramFolder.Reset()
-        Array.Clear(LegComments, 0, LegComments.Length)
-        Dim forms = PritaDex.My.MyProject.Forms
-        forms.Intro.Show()
-        ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
-        Using New Dialogs()
-            ProgramFolder.Raise(forms.Disc, "cmdDiscYes_Click")
-        End Using
-        Return forms.TripPlanning
+        Return ProgramFolder.StartPlanner()
     End Function
 
     ''' <summary>Plans the next leg with Enter after each box; the services frames run their pick, then O.K.;

@@ -2,17 +2,6 @@
 Public Class HelpAndMapTests
     Private Const Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
 
-    Private Shared Function StartPlanner() As TripPlanning
-        ProgramFolder.Reset()
-        Dim forms = PritaDex.My.MyProject.Forms
-        forms.Intro.Show()
-        ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
-        Using New Dialogs()
-            ProgramFolder.Raise(forms.Disc, "cmdDiscYes_Click")
-        End Using
-        Return forms.TripPlanning
-    End Function
-
     Private Shared Sub Run(target As Object, method As String)
         target.GetType().GetMethod(method, Flags).Invoke(target, Nothing)
     End Sub

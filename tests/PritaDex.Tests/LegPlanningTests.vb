@@ -3,38 +3,14 @@
 Public Class LegPlanningTests
     ''' <summary>The program started as the user starts it, up to the leg boxes of the first leg.</summary>
     Private Shared Function Planner() As TripPlanning
-        ProgramFolder.Reset()
-        Dim forms = PritaDex.My.MyProject.Forms
-        forms.Intro.Show()
-        ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
-        Using New Dialogs()
-            ProgramFolder.Raise(forms.Disc, "cmdDiscYes_Click")
-        End Using
-        ProgramFolder.Raise(forms.TripPlanning, "cmdContinuePlanning_Click")
-        Return forms.TripPlanning
+        Dim tp = ProgramFolder.StartPlanner()
+        ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
+        Return tp
     End Function
 
-    ''' <summary>Types text (Nothing keeps what the box shows) and presses Enter in a box.</summary>
-    Private Shared Sub Enter(tp As TripPlanning, box As TextBox, text As String)
-        If text IsNot Nothing Then box.Text = text
-        ProgramFolder.Key(tp, box.Name & "_KeyPress", ChrW(13))
-    End Sub
-
-    ''' <summary>Walks the open leg from the leg number to the reserve, taking the services frames and
-    ''' answering No to comments; then opens the next leg.</summary>
+    ''' <summary>Plans the open leg, then opens the next one.</summary>
     Private Shared Sub PlanLeg(tp As TripPlanning, tl As String, mmdd As String, hhmm As String, dep As String, dest As String, Optional wind As String = Nothing)
-        Enter(tp, tp.txtLeg, Nothing)
-        Enter(tp, tp.txtTorL, tl)
-        Enter(tp, tp.txtDate, mmdd)
-        Enter(tp, tp.txtTime, hhmm)
-        Enter(tp, tp.txtDepID, dep)
-        If tp.frameFBOs.Visible Then ProgramFolder.Raise(tp, "cmdSelFBOok_Click")
-        Enter(tp, tp.txtDestID, dest)
-        If tp.frameFBOs.Visible Then ProgramFolder.Raise(tp, "cmdSelFBOok_Click")
-        Enter(tp, tp.txtWind, wind)
-        Using New Dialogs(DialogResult.No)
-            Enter(tp, tp.txtFuelReserve, Nothing)
-        End Using
+        ProgramFolder.PlanLeg(tp, tl, mmdd, hhmm, dep, dest, wind)
         ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
     End Sub
 

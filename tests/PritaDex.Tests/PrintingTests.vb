@@ -2,15 +2,7 @@
 Public Class PrintingTests
     ''' <summary>From the splash to the planner, then leg 1 KICT-KDEN on 03/15 at 0900 typed in box by box, crew hotel checked.</summary>
     Private Shared Function PlanOneLeg() As TripPlanning
-        ProgramFolder.Reset()
-        Array.Clear(LegComments, 0, LegComments.Length) ' module arrays outlive a test; a fresh start has no comments
-        Dim forms = PritaDex.My.MyProject.Forms
-        forms.Intro.Show()
-        ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
-        Using New Dialogs()
-            ProgramFolder.Raise(forms.Disc, "cmdDiscYes_Click")
-        End Using
-        Dim tp = forms.TripPlanning
+        Dim tp = ProgramFolder.StartPlanner()
         Dim enter = Sub(box As String, text As String)
                         If text IsNot Nothing Then CType(CallByName(tp, box, CallType.Get), TextBox).Text = text
                         Using New Dialogs(DialogResult.No)

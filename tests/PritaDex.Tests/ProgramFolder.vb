@@ -24,6 +24,43 @@ Friend Module ProgramFolder
         sqlite.WaitForExit()
     End Sub
 
+    ''' <summary>Starts the program as the user does (splash, disclaimer Yes) and returns the planner; fresh puts the
+    ''' program folder back first, and the comments the last test left in Module1 are cleared.</summary>
+    Function StartPlanner(Optional fresh As Boolean = True) As TripPlanning
+        Dim forms = PritaDex.My.MyProject.Forms
+        If fresh Then Reset() Else forms.TripPlanning = Nothing : forms.Disc = Nothing : forms.Intro = Nothing
+        Array.Clear(LegComments, 0, LegComments.Length)
+        forms.Intro.Show()
+        Raise(forms.Intro, "IntroTimer_Tick")
+        Using New Dialogs()
+            Raise(forms.Disc, "cmdDiscYes_Click")
+        End Using
+        Return forms.TripPlanning
+    End Function
+
+    ''' <summary>Types text (Nothing keeps what the box shows) and presses Enter in a planner box.</summary>
+    Sub Enter(tp As TripPlanning, box As TextBox, text As String)
+        If text IsNot Nothing Then box.Text = text
+        Key(tp, box.Name & "_KeyPress", ChrW(13))
+    End Sub
+
+    ''' <summary>Walks the open leg from the leg number to the reserve, taking the services frames with O.K. and
+    ''' answering No to comments.</summary>
+    Sub PlanLeg(tp As TripPlanning, tl As String, mmdd As String, hhmm As String, dep As String, dest As String, Optional wind As String = Nothing)
+        Enter(tp, tp.txtLeg, Nothing)
+        Enter(tp, tp.txtTorL, tl)
+        Enter(tp, tp.txtDate, mmdd)
+        Enter(tp, tp.txtTime, hhmm)
+        Enter(tp, tp.txtDepID, dep)
+        If tp.frameFBOs.Visible Then Raise(tp, "cmdSelFBOok_Click")
+        Enter(tp, tp.txtDestID, dest)
+        If tp.frameFBOs.Visible Then Raise(tp, "cmdSelFBOok_Click")
+        Enter(tp, tp.txtWind, wind)
+        Using New Dialogs(DialogResult.No)
+            Enter(tp, tp.txtFuelReserve, Nothing)
+        End Using
+    End Sub
+
     ''' <summary>Calls a form's private handler (an event the user raises) by name.</summary>
     Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
         target.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(target, {target, If(e, EventArgs.Empty)})

@@ -1,38 +1,14 @@
 ' Issue 6 (trip files, settings, backup) and issue 4 (the VB6 stand-in as the planner joins it), from the program's start.
 
 Public Class TripFilesTests
-    ''' <summary>Starts the program as the user does; fresh puts the program folder back to its shipped state first.</summary>
     Private Shared Function Start(Optional fresh As Boolean = True) As TripPlanning
-        Dim forms = PritaDex.My.MyProject.Forms
-        If fresh Then ProgramFolder.Reset() Else forms.TripPlanning = Nothing : forms.Disc = Nothing : forms.Intro = Nothing
-        forms.Intro.Show()
-        ProgramFolder.Raise(forms.Intro, "IntroTimer_Tick")
-        Using New Dialogs()
-            ProgramFolder.Raise(forms.Disc, "cmdDiscYes_Click")
-        End Using
-        Return forms.TripPlanning
+        Return ProgramFolder.StartPlanner(fresh)
     End Function
-
-    Private Shared Sub Enter(tp As TripPlanning, box As TextBox, text As String)
-        If text IsNot Nothing Then box.Text = text
-        ProgramFolder.Key(tp, box.Name & "_KeyPress", ChrW(13))
-    End Sub
 
     ''' <summary>Begin/Continue Planning, then one leg through its boxes with the suggested wind and reserve; no comments.</summary>
     Private Shared Sub PlanLeg(tp As TripPlanning, mmdd As String, hhmm As String, dep As String, dest As String)
         ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
-        Enter(tp, tp.txtLeg, Nothing)
-        Enter(tp, tp.txtTorL, "T")
-        Enter(tp, tp.txtDate, mmdd)
-        Enter(tp, tp.txtTime, hhmm)
-        Enter(tp, tp.txtDepID, dep)
-        If tp.frameFBOs.Visible Then ProgramFolder.Raise(tp, "cmdSelFBOok_Click")
-        Enter(tp, tp.txtDestID, dest)
-        If tp.frameFBOs.Visible Then ProgramFolder.Raise(tp, "cmdSelFBOok_Click")
-        Enter(tp, tp.txtWind, Nothing)
-        Using New Dialogs(DialogResult.No)
-            Enter(tp, tp.txtFuelReserve, Nothing)
-        End Using
+        ProgramFolder.PlanLeg(tp, "T", mmdd, hhmm, dep, dest)
     End Sub
 
     Private Shared Function TwoLegTrip() As TripPlanning
