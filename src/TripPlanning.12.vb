@@ -94,6 +94,7 @@ Partial Public Class TripPlanning
 
     Private Sub cmdACCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdACCancel.Click
         frameACChange.Visible = False
+        SelAC = QuickPlnSelAC
         MenuEnable()
         EnableTP()
         ContExitEnable()
@@ -199,6 +200,8 @@ Partial Public Class TripPlanning
             lboQP.Items.Add(QPLeg(Pt))
         Next Pt
 L0:
+        ' A click in the list set SelAC; after No it names the loaded aircraft again.
+        SelAC = QuickPlnSelAC
         MenuEnable()
         EnableTP()
         ContExitEnable()

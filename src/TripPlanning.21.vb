@@ -291,8 +291,6 @@ Partial Public Class TripPlanning 'Trip Planning
 
         Loc = Me.Location
         FormPosition()
-        ' A retrieved trip has no leg chosen yet: the map opens on its first leg.
-        If Val(MapLeg) < 1 Then MapLeg = 1
         QPRoutes.Show()
         Me.Hide()
 

@@ -39,6 +39,8 @@ Partial Public Class TripPlanning
 			QPSaveName = VB.Left(QPRetNm, BLen - 3)
 			' The next leg departs from the last saved leg's destination.
 			Leg = NumLegs + 1
+			' The map opens on the retrieved trip's first leg.
+			MapLeg = 1
 			lboQP.Items.Clear()
 			For J = 1 To NumLegs
 				lboQP.Items.Add(QPLeg(J))

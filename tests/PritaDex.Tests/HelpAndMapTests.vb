@@ -68,6 +68,29 @@ Public Class HelpAndMapTests
     End Sub
 
     <Fact>
+    Sub RetrievedTripsMapOpensOnItsFirstLegAfterALaterLegOfAnotherTrip()
+        Dim tp = StartPlanner()
+        ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
+        ProgramFolder.PlanLeg(tp, "T", "0615", "0800", "KDEN", "KLAX")
+        tp.mnuSaveArray(0).PerformClick()
+        tp.txtQPFileName.Text = "One"
+        ProgramFolder.Raise(tp, "cmdFilNamOK_Click")
+        Using New Dialogs(DialogResult.No)
+            tp.mnuFilNew.PerformClick()
+        End Using
+        ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
+        ProgramFolder.PlanLeg(tp, "T", "0616", "0900", "KICT", "KTEB")
+        ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
+        ProgramFolder.PlanLeg(tp, "T", "0617", "0900", "KTEB", "KBOS")
+        Assert.Equal("2", MapLeg)
+        Using New Dialogs(DialogResult.No)
+            tp.mnuFilRetDel(0).PerformClick()
+        End Using
+        ProgramFolder.Raise(tp, "cmdRetDelQP_Click")
+        Assert.Equal("KDEN-KLAX", DepId(MapLeg) & "-" & DestId(MapLeg))
+    End Sub
+
+    <Fact>
     Sub RouteMapAddressNamesTheLegEtopsAndEngineOutSpeed()
         ProgramFolder.Reset()
         DepId(2) = "KDEN" : DestId(2) = "KLAX" : NumLegs = 2 : MapLeg = "2"

@@ -110,6 +110,25 @@ Public Class TripFilesTests
     End Sub
 
     <Fact>
+    Sub RefusedOrCancelledAircraftChangeLeavesTheReserveDefaultToTheLoadedAircraft()
+        Dim tp = Start()
+        PlanLeg(tp, "0615", "0800", "KICT", "KTEB")
+        Dim shipped = File.ReadAllBytes("C560XL.AC")
+        For Each answer In {"No", "Cancel"}
+            tp.mnuSetChange.PerformClick()
+            tp.flbQPAircraft.SelectedItem = "C560XL.AC"
+            Using New Dialogs(DialogResult.No)
+                ProgramFolder.Raise(tp, If(answer = "No", "cmdACSelect_Click", "cmdACCancel_Click"))
+            End Using
+            tp.mnuSetReserve.PerformClick()
+            tp.txtDefFRes.Text = If(answer = "No", "1250", "1300")
+            ProgramFolder.Raise(tp, "cmdChFResOK_Click")
+            Assert.Equal(tp.txtDefFRes.Text, Trim(File.ReadAllLines("LEAR45.AC").Last()))
+            Assert.Equal(shipped, File.ReadAllBytes("C560XL.AC"))
+        Next
+    End Sub
+
+    <Fact>
     Sub NewFuelReserveIsWrittenIntoTheAircraftFileAndUsedByTheNextLeg()
         Dim tp = Start()
         tp.mnuSetReserve.PerformClick()
