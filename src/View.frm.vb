@@ -527,6 +527,8 @@ Partial Friend Class View
                     If StrLen <= LineLen Then
                         'Move the rest to the next line
                         LL(i + 1) = LStr
+                        ' Cuts at blanks can need one line more than the rounded count: count the lines used.
+                        If StrLen > 0 Then NumLines = i + 1
                         ' Leaves both loops at once, since the rest of the text is already placed.
                         GoTo 100
                     End If

@@ -62,14 +62,13 @@ Public Class PrintingTests
         Dim view = PritaDex.My.MyProject.Forms.View
         view.txtCTY.Text = "Wichita"
         ProgramFolder.Key(view, "txtCTY_KeyPress", ChrW(13))
-        view.txtComment.Text = "Customs on request with one hour notice to the FBO. Ramp is tight on event days, so call ahead."
+        view.txtComment.Text = "Noise abatement procedures strictly enforced daily; departures-to-the-north preferred after dark"
         Using New Dialogs(DialogResult.Cancel)
             ProgramFolder.Raise(view, "mnuFilPrint_Click")
         End Using
         Dim printed = File.ReadAllLines("QP_Print.txt")
         Assert.Contains("         Identifier:      KICT", printed)
-        Assert.Contains("         Customs on request with one hour notice to the ", printed)
-        Assert.Contains("         FBO. Ramp is tight on event days, so call ahead. ", printed)
+        Assert.Contains("         Noise abatement procedures strictly enforced " & vbCrLf & "         daily; departures-to-the-north preferred after " & vbCrLf & "         dark " & vbCrLf, File.ReadAllText("QP_Print.txt"))
         Assert.Contains(printed, Function(l) l.StartsWith("         Prairie Air Center"))
     End Sub
 End Class
