@@ -227,6 +227,8 @@ Partial Public Class TripPlanning
 		' The entry field now points at the slot after the last leg, ready for a new leg.
 		Leg = NumLegs + 1
 		txtLeg.Text = CStr(Leg)
+		' A map left on a leg past the new last leg opens on the new last leg.
+		If Val(MapLeg) > NumLegs Then MapLeg = NumLegs
 		' This runs after the arrays are compacted, so distances and times are worked out from the
 		' new leg order.
 		DistTimCalc()

@@ -91,6 +91,19 @@ Public Class HelpAndMapTests
     End Sub
 
     <Fact>
+    Sub MapOpensOnTheNewLastLegAfterTheLastLegIsDeleted()
+        Dim tp = StartPlanner()
+        ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
+        ProgramFolder.PlanLeg(tp, "T", "0310", "0800", "KORD", "KATL")
+        ProgramFolder.Raise(tp, "cmdContinuePlanning_Click")
+        ProgramFolder.PlanLeg(tp, "T", Nothing, "1300", Nothing, "KMIA")
+        tp.lboQP.SelectedIndex = 1
+        ProgramFolder.Raise(tp, "lboQP_Click")
+        ProgramFolder.Raise(tp, "mnuEdiDel_Click")
+        Assert.Equal("KORD-KATL", DepId(MapLeg) & "-" & DestId(MapLeg))
+    End Sub
+
+    <Fact>
     Sub RouteMapAddressNamesTheLegEtopsAndEngineOutSpeed()
         ProgramFolder.Reset()
         DepId(2) = "KDEN" : DestId(2) = "KLAX" : NumLegs = 2 : MapLeg = "2"
