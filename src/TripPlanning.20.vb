@@ -109,6 +109,8 @@ Partial Public Class TripPlanning
         TotQPTime = CStr(Nothing)
         QuickPlnSelAC = CStr(Nothing)
         FileOpen(1, QPRetNm, OpenMode.Input)
+        ' A file too short for even the leg count is also one the layout can't read.
+        On Error GoTo 1999
 
         '*****************************************************************************
         'Input all of the QP fields for each leg into the appropriate arrays for use

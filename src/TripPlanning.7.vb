@@ -327,7 +327,7 @@ Partial Public Class TripPlanning
 		DisableCBOs()
 		
 		If T_L(Leg) = "" Then
-			txtLeg.Text = "T"
+			txtTorL.Text = "T"
 			T_L(Leg) = "T"
 		End If
 		

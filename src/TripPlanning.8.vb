@@ -71,8 +71,8 @@ Partial Public Class TripPlanning
                 gyr = curyr + 1
             End If
 
-            ' February allows 2.29 only when gyr is one of the years listed below. Every other
-            ' year, including any after 2104, caps it at 2.28.
+            ' February allows 2.29 only when gyr is one of the years listed below with 2.29 (2100 is
+            ' no leap year). Every other year, including any after 2104, caps it at 2.28.
             LstYrDy = 2.28
             If gyr = 2000 Then LstYrDy = 2.29
             If gyr = 2004 Then LstYrDy = 2.29
@@ -99,7 +99,7 @@ Partial Public Class TripPlanning
             If gyr = 2088 Then LstYrDy = 2.29
             If gyr = 2092 Then LstYrDy = 2.29
             If gyr = 2096 Then LstYrDy = 2.29
-            If gyr = 2100 Then LstYrDy = 2.29
+            If gyr = 2100 Then LstYrDy = 2.28
             If gyr = 2104 Then LstYrDy = 2.29
 
             ' A whole-number value means the day typed was "00". For example, "0700" reads as 7,
@@ -247,10 +247,10 @@ Partial Public Class TripPlanning
                 GoTo EventExitSub
             End If
 
-            ' The text is rebuilt from the first and last two characters only, so "0315" and
-            ' "03/15" both show as "03/15". Anything typed between them is dropped.
-            txtDate.Text = mon + "/" + day
-            LegDate(Leg) = mon + "/" + day
+            ' The text is rebuilt from the month's value as two digits and the last two characters,
+            ' so "0315", "03/15" and "3/15" all show as "03/15". Anything typed between is dropped.
+            txtDate.Text = Format(Val(mon), "00") + "/" + day
+            LegDate(Leg) = Format(Val(mon), "00") + "/" + day
             DateFill()
             txtTime.Focus()
         End If

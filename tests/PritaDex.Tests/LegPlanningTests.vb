@@ -195,7 +195,9 @@ Public Class LegPlanningTests
         Enter(tp, tp.txtDate, "0231")
         Assert.Equal("", tp.txtDate.Text)
         Assert.False(tp.txtTime.Enabled)
-        Enter(tp, tp.txtDate, "0228")
+        ' A one-digit month with a slash is taken as two digits.
+        Enter(tp, tp.txtDate, "2/28")
+        Assert.Equal({"02/28", "Feb28"}, {tp.txtDate.Text, Arr(tp, "QPDate")(1)})
         Enter(tp, tp.txtTime, "2500")
         Assert.Equal("", tp.txtTime.Text)
         Assert.True(tp.txtTime.Enabled)
