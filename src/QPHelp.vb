@@ -47,6 +47,7 @@ Friend Class QPHelp
             Dim online As Boolean
 
             online = My.Computer.Network.Ping("www.planner-support.example")
+            If Not online Then Throw New Exception("No answer from the update site")
 
             'if no connection then do not display the update panel and send a message
         Catch ex As Exception
@@ -91,9 +92,9 @@ Friend Class QPHelp
         End If
 
         'send and retrieve data to and from pritadex site 
-        Dim WebStream As System.IO.Stream
+        Dim WebStream As System.IO.Stream = Nothing
         Dim WebReader As System.IO.StreamReader
-        Dim client As System.Net.WebClient
+        Dim client As System.Net.WebClient = Nothing
 
 
         Try
@@ -108,6 +109,9 @@ Friend Class QPHelp
             MsgBox("Update may not be available. Try later or" & vbNewLine & _
                    "contact PritaDex.")
             Exit Sub
+        Finally
+            If WebStream IsNot Nothing Then WebStream.Close()
+            client.Dispose()
         End Try
 
         'backup current TZ file first
@@ -116,8 +120,22 @@ Friend Class QPHelp
         'save the updated file just downloaded.
         SaveTZfile()
 
-        'load the TZ with the updated entries
-        LoadTZ()
+        'load the TZ with the updated entries; if the new file cannot be read, the backup is put
+        'back and loaded, and the TZ message shows again what it showed before
+        Dim OldMessage As String = lblTZMessage.Text, OldColor As Color = lblTZMessage.ForeColor
+        Try
+            LoadTZ()
+        Catch ex As Exception
+            FileClose(1)
+            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\tzonesBU.dat", My.Application.Info.DirectoryPath & "\TZONES.DAT", True)
+            LoadTZ()
+            lblTZMessage.Text = OldMessage
+            lblTZMessage.ForeColor = OldColor
+            btnUpdateTZ.Visible = True
+            MsgBox("Update may not be available. Try later or" & vbNewLine & _
+                   "contact PritaDex.")
+            Exit Sub
+        End Try
 
         'hide label and button and panel for data entry
         panelTZupdate.Visible = False
@@ -129,9 +147,10 @@ Friend Class QPHelp
 
         FileOpen(1, My.Application.Info.DirectoryPath & "\tzonesBU.dat", OpenMode.Output)
 
-        PrintLine(1, N1)
-        PrintLine(1, N2)
-        PrintLine(1, N3)
+        ' The names are written in quotes, as TZONES.DAT has them, so a comma in one reads back as one field.
+        WriteLine(1, N1)
+        WriteLine(1, N2)
+        WriteLine(1, N3)
         PrintLine(1, N4)
         PrintLine(1, N5)
         PrintLine(1, TzExpire)

@@ -64,15 +64,26 @@ skip:
         Url = "http://www.gcmap.com/map?P=" + Route + "&E=" + Etop_min + _
         "&PATH-COLOR=green&MS=wls&MR=50&MX=450x300&PM=*&PW=3" + _
         "&EV=" + Eng_out_spd + "&EU=kts"
-        PictureBox1.Image = webDownloadImage(Url, False, "D:\01A_Temp\ETOPS.jpg")
+        ' With no network, a map server error or an answer that is no picture, no map is shown and the
+        ' user is told; the map shown before is released once it is replaced.
+        Dim OldMap As Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = webDownloadImage(Url, False, "D:\01A_Temp\ETOPS.jpg")
+        Catch ex As Exception
+            PictureBox1.Image = Nothing
+            MsgBox("Map not available!" & vbNewLine & vbNewLine & "Requires Internet Connection or website" & vbNewLine & "not available at this time.")
+        End Try
+        If OldMap IsNot Nothing Then OldMap.Dispose()
         ' Keep this last: writing txtEngOut.Text fires TextChanged, which enables the button
         ' again.
         btnDisplayRoute.Enabled = False
     End Sub
     Private Function webDownloadImage(ByVal Url As String, Optional ByVal saveFile As Boolean = False, Optional ByVal location As String = "C:\") As Image
         Dim LocalBitmap As Image
-        Dim client As WebClient = New WebClient()
-        Dim bytes() As Byte = client.DownloadData(Url)
+        Dim bytes() As Byte
+        Using client As WebClient = New WebClient()
+            bytes = client.DownloadData(Url)
+        End Using
         ' A Bitmap built from a stream needs that stream open for the image's life, so it is not
         ' closed here.
         Dim stream As New MemoryStream(bytes)

@@ -57,6 +57,72 @@ Public Class HelpAndMapTests
     End Sub
 
     <Fact>
+    Sub UpdateTZAnsweredWithAnErrorPageKeepsTheOldTableForThisRunAndTheNext()
+        ProgramFolder.Reset()
+        File.WriteAllText("TZONES.DAT", File.ReadAllText("TZONES.DAT").Replace("Sample Aviation Flight Dept.", "Sample Aviation, Flight Dept.").Replace("12-31-2027", "01-15-2025"))
+        Dim tp = StartPlanner(fresh:=False)
+        Dim help = PritaDex.My.MyProject.Forms.QPHelp
+        help.txtUpdateName.Text = "Jane Smith"
+        help.txtUpdateCompany.Text = "Sample Aviation"
+        help.txtUpdateEmail.Text = "ops@sample-aviation.example"
+        ' The update site answers a short error page with status 200, through a proxy on loopback.
+        Dim site As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        site.Start()
+        Dim answer = Threading.Tasks.Task.Run(Sub()
+                                                  Using client = site.AcceptTcpClient(), stream = client.GetStream()
+                                                      stream.Read(New Byte(8191) {}, 0, 8192)
+                                                      Dim page = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Type: text/html" & vbCrLf & vbCrLf & "<html><body>Service unavailable</body></html>" & vbCrLf)
+                                                      stream.Write(page, 0, page.Length)
+                                                  End Using
+                                              End Sub)
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", CType(site.LocalEndpoint, Net.IPEndPoint).Port)
+        Try
+            Using d As New Dialogs()
+                ProgramFolder.Raise(help, "btnUpdateTZWeb_Click_1")
+                Assert.StartsWith("Update may not be available.", Assert.Single(d.Texts))
+            End Using
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+            site.Stop()
+        End Try
+        Assert.True(answer.IsCompleted)
+        Assert.Equal("01-15-2025", TzExpire)
+        Assert.Equal(7, TZ)
+        Assert.Equal("  Your TZ database has expired!", help.lblTZMessage.Text)
+        Assert.Equal(Drawing.Color.Red, help.lblTZMessage.ForeColor)
+        StartPlanner(fresh:=False)
+        Assert.Equal("Sample Aviation, Flight Dept.", N1)
+        Assert.Equal("01-15-2025", TzExpire)
+        Assert.Equal({"E", "C", "M", "A", "P", "K", "H"}, ZC.Skip(1).Take(7))
+    End Sub
+
+    <Fact>
+    Sub RouteMapOpenedWithNoNetworkTellsTheUserAndShowsNoMap()
+        ProgramFolder.Reset()
+        DepId(1) = "KDEN" : DestId(1) = "KLAX" : NumLegs = 1 : MapLeg = "1"
+        ' A proxy port that nothing listens on: every map download fails as with no network.
+        Dim closed As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        closed.Start()
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", CType(closed.LocalEndpoint, Net.IPEndPoint).Port)
+        closed.Stop()
+        Dim map = PritaDex.My.MyProject.Forms.QPRoutes
+        Try
+            Using d As New Dialogs()
+                map.Show()
+                Assert.StartsWith("Map not available!", Assert.Single(d.Texts))
+            End Using
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+        Assert.True(map.Visible)
+        Assert.Null(map.PictureBox1.Image)
+        Assert.Equal("KDEN-KLAX", map.Label2.Text)
+        map.Close()
+    End Sub
+
+    <Fact>
     Sub UpdateTZWithNoNameAsksAgainWithoutFetching()
         Dim tp = StartPlanner()
         Dim help = PritaDex.My.MyProject.Forms.QPHelp
@@ -115,10 +181,9 @@ Public Class HelpAndMapTests
         Assert.Null(url.GetValue(map))
         map.RadioButton3.Checked = True
         map.txtEngOut.Text = "250"
-        Try
+        Using New Dialogs()
             Run(map, "DisplayRoute")
-        Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is Net.WebException
-        End Try
+        End Using
         Assert.Equal("http://www.gcmap.com/map?P=KDEN-KLAX&E=120&PATH-COLOR=green&MS=wls&MR=50&MX=450x300&PM=*&PW=3&EV=250&EU=kts", url.GetValue(map))
     End Sub
 End Class
