@@ -124,10 +124,12 @@ Partial Public Class TripPlanning 'Trip Planning
                 If (result = DialogResult.OK) Then
                     pd.Print()
                 End If
+                pd.Dispose()
             Finally
                 ' This runs only after pd.Print returns, so every page has been read from the open
                 ' reader before it is closed.
                 streamToPrint.Close()
+                If printFont IsNot Nothing Then printFont.Dispose()
             End Try
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -166,9 +168,9 @@ Partial Public Class TripPlanning 'Trip Planning
             count += 1
 
         End While
-        ' If the loop stopped because the page was full, line still holds the last line drawn, so
-        ' another page is asked for. A Nothing line means the file ran out.
-        If line IsNot Nothing Then
+        ' Another page is asked for only while the file has lines left, so a file that ends at the
+        ' bottom of a page gives no blank page.
+        If streamToPrint.Peek() >= 0 Then
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False
@@ -206,7 +208,8 @@ Partial Public Class TripPlanning 'Trip Planning
             FileClose(1)
         Else
             FileClose(1)
-            MkDir(My.Application.Info.DirectoryPath & "\QPBackup")
+            ' The folder may be left from a backup that stopped before Data.mdb was copied.
+            My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\QPBackup")
         End If
         FileOpen(1, My.Application.Info.DirectoryPath & "\QPBackup\BackupDate.dat", OpenMode.Output)
         ' The first line of BackupDate.dat holds its own path, and the second holds the date.
@@ -280,10 +283,11 @@ Partial Public Class TripPlanning 'Trip Planning
         Try
             Dim myPing As Boolean
             myPing = My.Computer.Network.Ping("www.gcmap.com")
-            If myPing = True Then
+            If myPing = False Then
+                Throw New Exception("No answer from the map site")
             End If
         Catch ex As Exception
-            ' Only an exception from Ping reaches this message and stops the route view.
+            ' A ping with no answer, or an exception from Ping, reaches this message and stops the route view.
             MsgBox("Map not available!" & vbNewLine & vbNewLine & "Requires Internet Connection or website" & vbNewLine & "not available at this time.")
             Exit Sub
         Finally

@@ -42,6 +42,20 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
+    Sub BackupIntoAFolderLeftWithoutItsDatabaseCopyBacksUpAllFiles()
+        Dim tp = ProgramFolder.StartPlanner()
+        ' A backup that stopped before data.mdb was copied leaves the folder with only the date file.
+        Directory.CreateDirectory("QPBackup")
+        File.WriteAllText(Path.Combine("QPBackup", "BackupDate.dat"), "")
+        Using d As New Dialogs()
+            tp.mnuFilBackup.PerformClick()
+            Assert.Contains("Data has been backed up in:", Assert.Single(d.Texts))
+        End Using
+        Assert.Equal(File.ReadAllBytes("data.mdb"), File.ReadAllBytes(Path.Combine("QPBackup", "Data.mdb")))
+        Assert.True(File.Exists(Path.Combine("QPBackup", "TZones.dat")))
+    End Sub
+
+    <Fact>
     Sub FilePrintSummaryWritesTheSummaryItineraryWithAllOfAWrappedComment()
         Dim tp = PlanOneLeg()
         LegComments(1) = "Crew meets passengers in the FBO lobby. Catering to be loaded before 0830; check the de-ice schedule with the line."
