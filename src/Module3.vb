@@ -67,7 +67,7 @@ Module Module3
         Dim Trise, Tset, M_degree, CosHr, CosHs, Sdrise, Sdset, Zone, Kf As Object
         If Lpr <> 0 Then
             Kf = 2
-        ElseIf Oby / 400 - Int(Oby / 400) = 0 Then
+        ElseIf Oby / 100 - Int(Oby / 100) = 0 And Oby / 400 - Int(Oby / 400) <> 0 Then
             Kf = 2
         Else
             Kf = 1
