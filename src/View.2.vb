@@ -295,12 +295,14 @@ Partial Friend Class View
                 ' quotes are doubled so a name such as O'Hare stays inside the criteria string.
                 .Find("City >= '" & Replace(Trim(txtCTY.Text), "'", "''") & "'")
                 ' If no city sorts at or after the text, Find leaves the cursor at EOF and this
-                ' read raises. The Catch then keeps the previous lngAirportID and Airport, and
-                ' PopulateControls below still runs.
+                ' read raises. The Catch then marks the airport not found, as SearchID does, and
+                ' leaves before PopulateControls.
                 lngAirportID = .Fields("ID").Value
                 Airport = "Found"
             End With
         Catch e As Exception
+            Airport = "Not Found"
+            Exit Sub
         End Try
         PopulateControls()
     End Sub
@@ -457,6 +459,8 @@ Partial Friend Class View
                 .Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
             End With
         Catch
+            ' Without the row there is nothing to show or to make the default.
+            Exit Sub
         End Try
         rsFBOs.MoveFirst()
 
@@ -519,6 +523,8 @@ Partial Friend Class View
                 .Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
             End With
         Catch
+            ' Without the row there is nothing to show or to make the default.
+            Exit Sub
         End Try
         rsCrewHotels.MoveFirst()
 

@@ -18,7 +18,8 @@ Partial Friend Class View
         Try
             rsTemp.Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic, ADODB.CommandTypeEnum.adCmdText)
         Catch ex As Exception
-
+            ' Without the row there is nothing to show or to make the default.
+            Exit Sub
         End Try
         rsTemp.MoveFirst()
         txtLimoName.Text = rsTemp.Fields("Name").Value
@@ -67,7 +68,8 @@ Partial Friend Class View
         Try
             rsTemp.Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic, ADODB.CommandTypeEnum.adCmdText)
         Catch ex As Exception
-
+            ' Without the row there is nothing to show or to make the default.
+            Exit Sub
         End Try
         rsTemp.MoveFirst()
         txtCatName.Text = rsTemp.Fields("Name").Value
@@ -114,10 +116,18 @@ Partial Friend Class View
         rsAirports.Fields("State").Value = txtState.Text
         rsAirports.Fields("Lat").Value = txtLatitude.Text
         rsAirports.Fields("Long").Value = txtLongitude.Text
-        ' CSng raises an exception for empty or non-numeric text. That happens after AddNew, with
-        ' the new row still pending.
-        rsAirports.Fields("Std").Value = CSng(txtStandard.Text)
-        rsAirports.Fields("Day").Value = CSng(txtDay.Text)
+        ' As in cmdSave, an empty offset is stored blank, and Val gives 0 for text that is not a
+        ' number.
+        If Len(txtStandard.Text) > 0 Then
+            rsAirports.Fields("Std").Value = Val(txtStandard.Text)
+        Else
+            rsAirports.Fields("Std").Value = ""
+        End If
+        If Len(txtDay.Text) > 0 Then
+            rsAirports.Fields("Day").Value = Val(txtDay.Text)
+        Else
+            rsAirports.Fields("Day").Value = ""
+        End If
         ' The zone code is always stored upper-cased.
         rsAirports.Fields("ZoneCode").Value = UCase(txtZoneCode.Text)
         ' An empty comment is written as an empty string rather than left unset.
@@ -195,6 +205,8 @@ Partial Friend Class View
     Private Sub cmdCityOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCityOK.Click
 
         SearchCity()
+        ' A city that sorts after every airport shows nothing, and the city search stays open.
+        If Airport = "Not Found" Then Exit Sub
 
         txtIdentifier.Visible = True
         txtCity.Visible = True

@@ -48,7 +48,7 @@ Partial Friend Class View
 		rsAirports.Fields("Lat").Value = txtLatitude.Text
 		rsAirports.Fields("Long").Value = txtLongitude.Text
 		
-		If Not IsDbNull(txtComment.Text) Then
+		If Len(txtStandard.Text) > 0 Then
 			' Val returns 0 for text that does not start with a number. For example, Val("-5")
 			' gives -5 and Val("abc") gives 0.
 			rsAirports.Fields("Std").Value = Val(txtStandard.Text)
@@ -56,7 +56,7 @@ Partial Friend Class View
 			rsAirports.Fields("Std").Value = ""
 		End If
 		
-		If Not IsDbNull(txtComment.Text) Then
+		If Len(txtDay.Text) > 0 Then
 			rsAirports.Fields("Day").Value = Val(txtDay.Text)
 		Else
 			rsAirports.Fields("Day").Value = ""
@@ -416,6 +416,7 @@ Partial Friend Class View
         txtID_Enter(txtID, New System.EventArgs())
         ClearControls()
         Clearcbos()
+        CLRmnu()
         
         TripPlanning.Show()
         
@@ -486,6 +487,8 @@ Partial Friend Class View
     ''' </summary>
     Public Sub mnuFilSeaCity_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles mnuFilSeaCity.Click
         ClearControls()
+        ' No airport is shown while searching, so its menus are turned off with its lists.
+        CLRmnu()
         DataLocked()
         cboFBOs.Items.Clear()
         cboCrewHotels.Items.Clear()
@@ -504,6 +507,7 @@ Partial Friend Class View
     End Sub
     Public Sub mnuFilSeaID_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles mnuFilSeaID.Click
         ClearControls()
+        CLRmnu()
         DataLocked()
         ' The identifier label and its OK button are hidden at the start of an identifier search.
         lblID.Visible = False

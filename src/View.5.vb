@@ -333,7 +333,7 @@ Partial Friend Class View
 		txtIdentifier.Text = UCase(txtIdentifier.Text)  
 		If AddAirport = "Add" Then
 			' The flag is cleared before the lookup so the duplicate check runs once per attempt.
-			' Only a duplicate restores "Add" so the next Leave checks again. With an empty
+			' A duplicate or an error restores "Add" so the next Leave checks again. With an empty
 			' identifier the flag stays cleared and focus does not move.
 			AddAirport = ""
 			If Len(txtIdentifier.Text) > 0 Then
@@ -356,6 +356,7 @@ Partial Friend Class View
 					End If
 				Catch ex As Exception
 					MsgBox("Error!", MsgBoxStyle.Critical, "Duplicate")
+					AddAirport = "Add"
 				End Try
 			End If
 		Else
@@ -547,8 +548,11 @@ Partial Friend Class View
 	End Sub 'pd_PrintPage
 	
 	Private Sub txtZoneCode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtZoneCode.TextChanged
-		' A second assignment of the same text makes no change, so this does not loop.
+		' A second assignment of the same text makes no change, so this does not loop. Setting Text
+		' puts the caret at the start, so it is put back where the typing left it.
+		Dim intCaret As Integer = txtZoneCode.SelectionStart
 		txtZoneCode.Text = UCase(txtZoneCode.Text)
+		txtZoneCode.SelectionStart = intCaret
 	End Sub
 	
 	

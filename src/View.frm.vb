@@ -488,7 +488,7 @@ Partial Friend Class View
     ''' <summary>
     ''' Splits LStr into lines of at most 51 characters in LL, breaking at a blank found up to 15
     ''' characters back. LStr is consumed as lines are taken, and LL must have room for NumLines + 1
-    ''' entries.
+    ''' entries. A line with no blank in that reach is cut at 51 characters.
     ''' </summary>
     Private Sub StringToLines() 'puts LStr into LL(1 to n)
         Dim i As Object
@@ -509,7 +509,9 @@ Partial Friend Class View
         Else
             NumLines = nn
         End If
-        For i = 1 To NumLines
+        ' Cuts at blanks can leave lines as short as 36 characters, so up to twice the rounded
+        ' count may be needed; NumLines is set to the lines used when the rest is placed.
+        For i = 1 To NumLines * 2
             ' Tries break points from LineLen back to LineLen - 15, which is 16 positions in all.
             For y = 0 To 15
                 ' For the last short piece, the width shrinks to what is left, so Left and Right
@@ -517,9 +519,11 @@ Partial Friend Class View
                 If StrLen <= LineLen Then LineLen = StrLen
                 SF(i) = Microsoft.VisualBasic.Left(LStr, LineLen - y)
                 'The indexing of a string to test for a blank doesn't work.
-                If Microsoft.VisualBasic.Right(SF(i), 1) = " " Then
-                    ' The taken line keeps its trailing blank, and the remainder starts right
-                    ' after it.
+                If Microsoft.VisualBasic.Right(SF(i), 1) = " " Or y = 15 Or y = LineLen - 1 Then
+                    ' With no blank in the window, the line is cut at its full width instead.
+                    If Microsoft.VisualBasic.Right(SF(i), 1) <> " " Then y = 0
+                    ' The taken line keeps its trailing blank, if any, and the remainder starts
+                    ' right after it.
                     LL(i) = Microsoft.VisualBasic.Left(LStr, LineLen - y)
                     LStr = Microsoft.VisualBasic.Right(LStr, StrLen - LineLen + y)
                     StrLen = Len(LStr)
@@ -527,7 +531,7 @@ Partial Friend Class View
                     If StrLen <= LineLen Then
                         'Move the rest to the next line
                         LL(i + 1) = LStr
-                        ' Cuts at blanks can need one line more than the rounded count: count the lines used.
+                        ' Cuts at blanks can need more lines than the rounded count: count the lines used.
                         If StrLen > 0 Then NumLines = i + 1
                         ' Leaves both loops at once, since the rest of the text is already placed.
                         GoTo 100

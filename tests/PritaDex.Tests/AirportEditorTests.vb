@@ -39,6 +39,8 @@ Public Class AirportEditorTests
         Assert.Equal("Van Nuys", v.txtCity.Text)
         Assert.Equal({3, 1, 2, 1, 2}, {v.cboFBOs.Items.Count, v.cboCrewHotels.Items.Count, v.cboPaxHotels.Items.Count, v.cboLimos.Items.Count, v.cboCatering.Items.Count})
         Assert.StartsWith("Ventura Boulevard Hotel", CStr(v.cboPaxHotels.SelectedItem))
+        FindIdent(v, "zzzz")
+        Assert.False(v.mnuFilDelFBO.Enabled)
     End Sub
 
     <Fact>
@@ -56,6 +58,9 @@ Public Class AirportEditorTests
             Assert.Contains("end of the recordset", d.Texts.Single())
         End Using
         Assert.Equal("Wichita", v.txtCity.Text)
+        FindCity(v, "zurich")
+        Assert.True(v.txtCTY.Visible)
+        Assert.Equal("", v.txtCity.Text)
     End Sub
 
     <Fact>
@@ -65,9 +70,9 @@ Public Class AirportEditorTests
         v.txtIdentifier.Text = "kapa"
         ProgramFolder.Key(v, "txtIdentifier_KeyPress", ChrW(13))
         v.txtCity.Text = "Englewood" : v.txtState.Text = "CO" : v.txtLatitude.Text = "N39-34.2" : v.txtLongitude.Text = "W104-50.9"
-        v.txtStandard.Text = "-7" : v.txtDay.Text = "-6" : v.txtZoneCode.Text = "M"
+        v.txtStandard.Text = "-7" : v.txtDay.Text = "" : v.txtZoneCode.Text = "M"
         ProgramFolder.Raise(v, "cmdAddOK_Click")
-        Assert.Equal("Englewood|CO|-7.0|M", Sql("SELECT City, State, Std, ZoneCode FROM tblAirports WHERE Ident = 'KAPA'"))
+        Assert.Equal("Englewood|CO|-7.0|''|M", Sql("SELECT City, State, Std, quote(Day), ZoneCode FROM tblAirports WHERE Ident = 'KAPA'"))
         FindIdent(v, "kapa")
         Assert.Equal("Englewood", v.txtCity.Text)
     End Sub
@@ -90,11 +95,16 @@ Public Class AirportEditorTests
         FindCity(v, "den")
         v.mnuEdiAP_Click(Nothing, EventArgs.Empty)
         v.txtState.Text = "Colorado"
+        v.txtStandard.Text = ""
+        v.txtZoneCode.Text = ""
+        For Each letter In "mst"
+            v.txtZoneCode.SelectedText = letter
+        Next
         ProgramFolder.Raise(v, "cmdSave_Click")
         v.mnuEdiAP_Click(Nothing, EventArgs.Empty)
         v.txtState.Text = "XX"
         ProgramFolder.Raise(v, "cmdCxAddEdit_Click")
-        Assert.Equal("Colorado", Sql("SELECT State FROM tblAirports WHERE Ident = 'KDEN'"))
+        Assert.Equal("Colorado|''|MST", Sql("SELECT State, quote(Std), ZoneCode FROM tblAirports WHERE Ident = 'KDEN'"))
         Assert.Equal("Colorado", v.txtState.Text)
         Assert.True(v.txtState.ReadOnly)
         Assert.True(v.cmdNext.Visible)
@@ -194,5 +204,6 @@ Public Class AirportEditorTests
         v.mnuFilExit_Click(Nothing, EventArgs.Empty)
         Assert.True(forms.TripPlanning.Visible)
         Assert.False(v.Visible)
+        Assert.False(v.mnuFilDelFBO.Enabled)
     End Sub
 End Class
