@@ -84,5 +84,11 @@ Public Class PrintingTests
         Assert.Contains("         Identifier:      KICT", printed)
         Assert.Contains("         Noise abatement procedures strictly enforced " & vbCrLf & "         daily; departures-to-the-north preferred after " & vbCrLf & "         dark " & vbCrLf, File.ReadAllText("QP_Print.txt"))
         Assert.Contains(printed, Function(l) l.StartsWith("         Prairie Air Center"))
+        ' A web address leaves no blank to cut at: the line is cut at its full width and nothing is lost.
+        view.txtComment.Text = "Noise rules: www.example.org/kict/noise-abatement-procedures-and-curfew.html"
+        Using New Dialogs(DialogResult.Cancel)
+            ProgramFolder.Raise(view, "mnuFilPrint_Click")
+        End Using
+        Assert.Contains("         Noise rules: www.example.org/kict/noise-abatement-p" & vbCrLf & "         rocedures-and-curfew.html " & vbCrLf, File.ReadAllText("QP_Print.txt"))
     End Sub
 End Class
