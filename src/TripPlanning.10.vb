@@ -20,6 +20,7 @@ Partial Public Class TripPlanning
 			End With
 		Catch excep As Exception
 			'Never mind
+			Exit Sub
 		End Try
 		lngName = rsTemp0.Fields("Name").Value
 		lngPhoneNumber = rsTemp0.Fields("PhoneNumber").Value
@@ -68,6 +69,7 @@ Partial Public Class TripPlanning
 			End With
 		Catch excep As Exception
 			'Never mind
+			Exit Sub
 		End Try
 		lngName = rsTemp0.Fields("Name").Value
 		lngPhoneNumber = rsTemp0.Fields("PhoneNumber").Value
@@ -107,6 +109,7 @@ Partial Public Class TripPlanning
 			End With
 		Catch excep As Exception
 			'Never mind
+			Exit Sub
 		End Try
 		lngName = rsTemp0.Fields("Name").Value
 		lngPhoneNumber = rsTemp0.Fields("PhoneNumber").Value
@@ -146,6 +149,7 @@ Partial Public Class TripPlanning
 			End With
 		Catch excep As Exception
 			'Never mind
+			Exit Sub
 		End Try
 		lngName = rsTemp0.Fields("Name").Value
 		lngPhoneNumber = rsTemp0.Fields("PhoneNumber").Value
@@ -181,8 +185,10 @@ Partial Public Class TripPlanning
 				.Open(strSQL, cn, 1, 2, 1)
 			End With
 			' Because rows are ordered by City, this lands on the first city at or after the typed
-			' text, so a partial entry like "Bos" reaches "Boston".
-			rsAirports.Find("City >= '" & CtySearch & "'")
+			' text, so a partial entry like "Bos" reaches "Boston". An apostrophe is doubled, as the
+			' filter's quoting needs; text past the last city shows the last one.
+			rsAirports.Find("City >= '" & Replace(CtySearch, "'", "''") & "'")
+			If rsAirports.EOF Then rsAirports.MoveLast()
 		Catch excep As Exception
 		End Try
 		PopulateCSearch()

@@ -211,9 +211,9 @@ L0:
 	
     Private Sub cmdApplyDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApplyDefault.Click
         Dim X As Object
-        ' Accepts 0 to 60 inclusive. Anything else beeps, clears the box and leaves the frame open
-        ' for another entry.
-        If txtTaxiDefault.Text < 0 Or txtTaxiDefault.Text > 60 Then
+        ' Accepts 0 to 60 inclusive. Anything else, an empty box too, beeps, clears the box and
+        ' leaves the frame open for another entry.
+        If Not IsNumeric(txtTaxiDefault.Text) OrElse (txtTaxiDefault.Text < 0 Or txtTaxiDefault.Text > 60) Then
             Beep()
             txtTaxiDefault.Text = ""
             txtTaxiDefault.Focus()
@@ -324,8 +324,14 @@ L0:
     ''' </summary>
     Private Sub cmdChFResOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChFResOK.Click
         Dim I As Object
-        ' CDbl raises an error on non-numeric text. Any fraction is dropped, so 250.9 is stored as
-        ' 250.
+        ' An empty or non-numeric entry beeps, clears the box and leaves the frame open for another
+        ' entry, as the taxi default does. Any fraction is dropped, so 250.9 is stored as 250.
+        If Not IsNumeric(txtDefFRes.Text) Then
+            Beep()
+            txtDefFRes.Text = ""
+            txtDefFRes.Focus()
+            Exit Sub
+        End If
         MR = Int(CDbl(txtDefFRes.Text))
         FileOpen(2, My.Application.Info.DirectoryPath & "\" & SelAC, OpenMode.Output)
         PrintLine(2, NumPoints)

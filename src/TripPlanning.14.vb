@@ -280,7 +280,7 @@ Partial Public Class TripPlanning
 		' Tries break points from column 60 back to column 45 and cuts at the first space found.
 		' Setting II to 15 ends the inner loop once a cut is made. With a 70-character segment
 		' whose space falls at column 57, the first line is those 57 characters and the remaining
-		' 13 go to the next Comment slot.
+		' 13 go to the next Comment slot. With no space in columns 45 to 60 the cut is at column 45.
 		For IA1 = NumLines To NumSubSegs + NumLines - 1
 			For II = 0 To 15
 				' The last piece is shorter than 60, so the window shrinks to its length.
@@ -288,7 +288,7 @@ Partial Public Class TripPlanning
 					MC1 = TT1
 				End If
 				PT1(IA1) = Strings.Left(LStr, MC1 - (II))
-				If Strings.Right(PT1(IA1), 1) = " " Then
+				If Strings.Right(PT1(IA1), 1) = " " Or II = 15 Then
 					Comment(IA1) = Strings.Left(LStr, MC1 - (II))
 					LStr = Strings.Right(LStr, TT1 - MC1 + (II))
 					TT1 = Len(LStr)
@@ -311,12 +311,15 @@ Partial Public Class TripPlanning
 	End Sub
 	
 	Private Sub cmdSumPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSumPrint.Click
-		' Any failure while writing or printing only returns focus to the summary list.
+		' A failure while writing the print file is shown and file 1 closed, then focus returns to
+		' the summary list; PrinterRoutine shows its own errors.
 		On Error GoTo ErrorHandler
 		Call SumToQP_Print()
 		Call PrinterRoutine()
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
+		FileClose(1)
 		lboSummary.Focus()
 	End Sub
 	
@@ -326,11 +329,14 @@ ErrorHandler:
 		Call PrinterRoutine()
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
+		FileClose(1)
 		lboPilot.Focus()
 	End Sub
 	
 	Private Sub flbQPAircraft_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles flbQPAircraft.DoubleClick
 		' A double-click records the selection and then acts as if the select button was pressed.
+		If flbQPAircraft.SelectedIndex < 0 Then Exit Sub ' nothing selected
 		SelAC = flbQPAircraft.Items(flbQPAircraft.SelectedIndex)
 		Call cmdACSelect_Click(cmdACSelect, New System.EventArgs())
 	End Sub
@@ -350,10 +356,12 @@ ErrorHandler:
 	End Sub
 	
 	Private Sub flbQPAircraft_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles flbQPAircraft.SelectedIndexChanged
+		If flbQPAircraft.SelectedIndex < 0 Then Exit Sub ' nothing selected
 		SelAC = flbQPAircraft.Items(flbQPAircraft.SelectedIndex)
 	End Sub
 	
 	Private Sub flbQPRetrieve_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles flbQPRetrieve.DoubleClick
+		If flbQPRetrieve.SelectedIndex < 0 Then Exit Sub ' nothing selected
 		QPRetNm = flbQPRetrieve.Items(flbQPRetrieve.SelectedIndex)
 		Call cmdRetDelQP_Click(cmdRetDelQP, New System.EventArgs())
 	End Sub
@@ -371,6 +379,7 @@ ErrorHandler:
 	End Sub
 	
 	Private Sub flbQPRetrieve_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles flbQPRetrieve.SelectedIndexChanged
+		If flbQPRetrieve.SelectedIndex < 0 Then Exit Sub ' nothing selected
 		QPRetNm = flbQPRetrieve.Items(flbQPRetrieve.SelectedIndex)
 	End Sub
 End Class

@@ -201,8 +201,9 @@ Partial Public Class TripPlanning
             KeyAscii = 0
             txtFuelReserve.Enabled = False
             TOS = ""
-            ' The reserve is right-aligned in 7 characters. CDbl needs numeric text in the box.
-            LegReserve(Leg) = Strings.Right("       " & Str(CDbl(txtFuelReserve.Text)), 7)
+            ' The reserve is right-aligned in 7 characters. Val reads an empty or non-numeric box as
+            ' 0, as the total below does.
+            LegReserve(Leg) = Strings.Right("       " & Str(Val(txtFuelReserve.Text)), 7)
 
             QPComps()
 
@@ -467,7 +468,8 @@ END_SUB:
                 .MoveFirst()
             End With
         Catch ex As Exception
-
+            ' With no row there is nothing to show.
+            Exit Sub
         End Try
 
         txtFBOName = rs.Fields("Name").Value

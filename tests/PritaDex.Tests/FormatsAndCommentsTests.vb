@@ -10,7 +10,8 @@ Public Class FormatsAndCommentsTests
     ''' <summary>Plans the next leg with Enter after each box; the services frames run their pick, then O.K.;
     ''' the comments question is answered with comments. (Every sample airport has services, so the destination frame always opens.)</summary>
     Private Sub PlanLeg(t As TripPlanning, dep As String, dest As String, Optional pickDep As Action = Nothing,
-                        Optional pickDest As Action = Nothing, Optional comments As DialogResult = DialogResult.No, Optional edit As Boolean = False)
+                        Optional pickDest As Action = Nothing, Optional comments As DialogResult = DialogResult.No, Optional edit As Boolean = False,
+                        Optional reserve As String = Nothing)
         If Not edit Then ProgramFolder.Raise(t, "cmdContinuePlanning_Click")
         ProgramFolder.Key(t, "txtLeg_KeyPress", Enter)
         t.txtTorL.Text = "T" : ProgramFolder.Key(t, "txtTorL_KeyPress", Enter)
@@ -21,6 +22,7 @@ Public Class FormatsAndCommentsTests
         t.txtDestID.Text = dest : ProgramFolder.Key(t, "txtDestID_KeyPress", Enter)
         pickDest?.Invoke() : ProgramFolder.Raise(t, "cmdSelFBOok_Click")
         ProgramFolder.Key(t, "txtWind_KeyPress", Enter)
+        If reserve IsNot Nothing Then t.txtFuelReserve.Text = reserve
         Using New Dialogs(comments)
             ProgramFolder.Key(t, "txtFuelReserve_KeyPress", Enter)
         End Using
@@ -83,6 +85,18 @@ Public Class FormatsAndCommentsTests
         For Each line In t.lboPilot.Items.Cast(Of String)().Where(Function(l) Trim(l) <> "")
             Assert.Contains(Trim(line), saved)
         Next
+    End Sub
+
+    <Fact>
+    Sub ACommentWithALongWebAddressShowsWholeOnThePilotPage()
+        Dim t = Start()
+        PlanLeg(t, "KICT", "KTEB", comments:=DialogResult.Yes)
+        ' The address spans columns 45 to 60, where no blank offers a cut.
+        t.txtLegComments.Text = "Catering: order through www.sampleaviationcatering.example/orders by noon the day before the flight, thanks."
+        ProgramFolder.Raise(t, "cmdSaveComments_Click")
+        t.mnuViePilot_Click(Nothing, EventArgs.Empty)
+        Dim shown = String.Join("", t.lboPilot.Items.Cast(Of String)().SkipWhile(Function(l) Trim(l) <> "Comments:").Skip(1).Select(Function(l) Mid(l, 11)))
+        Assert.Equal(t.txtLegComments.Text & " ", shown)
     End Sub
 
     <Fact>
@@ -160,5 +174,39 @@ Public Class FormatsAndCommentsTests
         ProgramFolder.Raise(t, "cmdPExitToPlanPage_Click")
         Assert.False(t.framePilot.Visible)
         Assert.True(t.cmdContinuePlanning.Visible)
+    End Sub
+
+    <Fact>
+    Sub ACitySearchPastTheLastCityShowsTheLastCityAndTheLegGoesOn()
+        Dim t = Start()
+        ProgramFolder.Raise(t, "cmdContinuePlanning_Click")
+        ProgramFolder.Key(t, "txtLeg_KeyPress", Enter)
+        t.txtTorL.Text = "T" : ProgramFolder.Key(t, "txtTorL_KeyPress", Enter)
+        t.txtDate.Text = "0615" : ProgramFolder.Key(t, "txtDate_KeyPress", Enter)
+        t.txtTime.Text = "0900" : ProgramFolder.Key(t, "txtTime_KeyPress", Enter)
+        ProgramFolder.Raise(t, "txtDepCity_Enter")
+        ' Wichita is the last sample city; nothing sorts at or after Youngstown.
+        t.txtDepSearch.Text = "Youngstown" : ProgramFolder.Key(t, "txtDepSearch_KeyPress", Enter)
+        Assert.Equal({"KICT", "Wichita, KS"}, {t.txtDepID.Text, t.txtDepCity.Text})
+        ProgramFolder.Key(t, "txtDepID_KeyPress", Enter)
+        ProgramFolder.Raise(t, "cmdSelFBOok_Click")
+        t.txtDestID.Text = "KTEB" : ProgramFolder.Key(t, "txtDestID_KeyPress", Enter)
+        ProgramFolder.Raise(t, "cmdSelFBOok_Click")
+        ProgramFolder.Key(t, "txtWind_KeyPress", Enter)
+        Using New Dialogs(DialogResult.No)
+            ProgramFolder.Key(t, "txtFuelReserve_KeyPress", Enter)
+        End Using
+        Assert.Equal("KICT", DepId(1))
+        Assert.Equal(1, t.lboQP.Items.Count)
+    End Sub
+
+    <Fact>
+    Sub AClearedReserveBoxPlansTheLegWithNoReserve()
+        Dim t = Start()
+        PlanLeg(t, "KICT", "KTEB", reserve:="")
+        Dim leg = Function(name As String) CType(GetType(TripPlanning).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(t), String())(1)
+        Assert.Equal("      0", leg("LegReserve"))
+        Assert.Equal(leg("LegBurn"), leg("LegTot"))
+        Assert.Equal(1, t.lboQP.Items.Count)
     End Sub
 End Class

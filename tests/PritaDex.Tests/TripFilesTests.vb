@@ -131,7 +131,13 @@ Public Class TripFilesTests
     <Fact>
     Sub NewFuelReserveIsWrittenIntoTheAircraftFileAndUsedByTheNextLeg()
         Dim tp = Start()
+        Dim shipped = File.ReadAllBytes("LEAR45.AC")
         tp.mnuSetReserve.PerformClick()
+        ' A cleared box beeps and asks again; the aircraft file stays as it was.
+        tp.txtDefFRes.Text = ""
+        ProgramFolder.Raise(tp, "cmdChFResOK_Click")
+        Assert.True(tp.frameChFRes.Visible)
+        Assert.Equal(shipped, File.ReadAllBytes("LEAR45.AC"))
         tp.txtDefFRes.Text = "900"
         ProgramFolder.Raise(tp, "cmdChFResOK_Click")
         Assert.Equal("900", Trim(File.ReadAllLines("LEAR45.AC").Last()))
@@ -140,14 +146,16 @@ Public Class TripFilesTests
     End Sub
 
     <Fact>
-    Sub TaxiOf75IsRefusedAndApplySaveKeepsTheNewDefault()
+    Sub TaxiOf75OrNoneIsRefusedAndApplySaveKeepsTheNewDefault()
         Dim tp = Start()
         tp.mnuSetBlock.PerformClick()
-        tp.txtTaxiDefault.Text = "75"
-        ProgramFolder.Raise(tp, "cmdApplyDefault_Click")
-        Assert.True(tp.frameTaxiDefault.Visible)
-        Assert.Equal("", tp.txtTaxiDefault.Text)
-        Assert.Equal("15", Taxi)
+        For Each typed In {"75", ""}
+            tp.txtTaxiDefault.Text = typed
+            ProgramFolder.Raise(tp, "cmdApplyDefault_Click")
+            Assert.True(tp.frameTaxiDefault.Visible)
+            Assert.Equal("", tp.txtTaxiDefault.Text)
+            Assert.Equal("15", Taxi)
+        Next
         tp.txtTaxiDefault.Text = "30"
         ProgramFolder.Raise(tp, "cmdOKDefault_Click")
         Assert.False(tp.frameTaxiDefault.Visible)
@@ -157,6 +165,17 @@ Public Class TripFilesTests
         Assert.Equal("1153", ETAL(1))
         Start(fresh:=False)
         Assert.Equal("30", Taxi)
+    End Sub
+
+    <Fact>
+    Sub DoubleClickInAnEmptyRetrieveListKeepsTheListOpen()
+        Dim tp = Start()
+        tp.mnuFilRetDel(0).PerformClick()
+        Assert.Empty(tp.flbQPRetrieve.Items)
+        ProgramFolder.Raise(tp, "flbQPRetrieve_DoubleClick")
+        Assert.True(tp.frameQPRetDel.Visible)
+        ProgramFolder.Raise(tp, "cmdCanRetrieve_Click")
+        Assert.False(tp.frameQPRetDel.Visible)
     End Sub
 
     <Fact>
