@@ -83,6 +83,7 @@ Partial Public Class TripPlanning
                     Else
                         Me.cboFBOs.Items.Add(sName)
                         alngFBOIDs(Me.cboFBOs.Items.Count) = rsFBOs.fields("ID").value
+                        DFBO = sName
                     End If
                     ' Move to the next record
                     rsFBOs.MoveNext()

@@ -188,6 +188,11 @@ Public Class FormatsAndCommentsTests
         ' Wichita is the last sample city; nothing sorts at or after Youngstown.
         t.txtDepSearch.Text = "Youngstown" : ProgramFolder.Key(t, "txtDepSearch_KeyPress", Enter)
         Assert.Equal({"KICT", "Wichita, KS"}, {t.txtDepID.Text, t.txtDepCity.Text})
+        ' Next from there is the end of the list: the message, not a crash.
+        Using d As New Dialogs()
+            ProgramFolder.Raise(t, "cmdDepNext_Click")
+            Assert.Equal({"You are at the end of the recordset and can go no further."}, d.Texts)
+        End Using
         ProgramFolder.Key(t, "txtDepID_KeyPress", Enter)
         ProgramFolder.Raise(t, "cmdSelFBOok_Click")
         t.txtDestID.Text = "KTEB" : ProgramFolder.Key(t, "txtDestID_KeyPress", Enter)
