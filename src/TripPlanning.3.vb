@@ -6,8 +6,8 @@ Partial Public Class TripPlanning
     Public WithEvents Label36 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' Opens the airport data before any controls are set up. A failure here is caught, and the
-    ''' form still loads without the recordset.
+    ''' Opens the airport data before any controls are set up. A failure here is caught and shown,
+    ''' and the form still loads without the recordset.
     ''' </summary>
     Private Sub TripPlanning_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim strSQL As String
@@ -26,7 +26,7 @@ Partial Public Class TripPlanning
                 .Open(strSQL, cn, CType(ADODB.CursorTypeEnum.adOpenKeyset, ADODB.CursorTypeEnum), CType(ADODB.LockTypeEnum.adLockPessimistic, ADODB.LockTypeEnum), ADODB.CommandTypeEnum.adCmdText)
             End With
         Catch e As Exception
-
+            MessageBox.Show(e.Message)
         Finally
 
         End Try

@@ -28,7 +28,8 @@ Partial Friend Class View
                 .Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic, ADODB.CommandTypeEnum.adCmdText)
             End With
         Catch ex As Exception
-
+            ' A missing or unreadable data.mdb is told, not dropped.
+            MessageBox.Show(ex.Message)
         End Try
 
         Me.Location = Loc

@@ -64,6 +64,16 @@ Public Class AirportEditorTests
     End Sub
 
     <Fact>
+    Sub MissingDatabaseIsToldWhenTheEditorOpens()
+        Dim tp = ProgramFolder.StartPlanner()
+        File.Delete("data.mdb")
+        Using d As New Dialogs()
+            tp.mnuVieAirport_Click(Nothing, EventArgs.Empty)
+            Assert.Single(d.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Sub AddedAirportIsSavedAndItsIdentifierSearchFindsIt()
         Dim v = Open()
         v.mnuFilAddAP_Click(Nothing, EventArgs.Empty)
