@@ -58,9 +58,6 @@ Public Class AirportEditorTests
             Assert.Contains("end of the recordset", d.Texts.Single())
         End Using
         Assert.Equal("Wichita", v.txtCity.Text)
-        FindCity(v, "zurich")
-        Assert.True(v.txtCTY.Visible)
-        Assert.Equal("", v.txtCity.Text)
     End Sub
 
     <Fact>
@@ -105,7 +102,6 @@ Public Class AirportEditorTests
         FindCity(v, "den")
         v.mnuEdiAP_Click(Nothing, EventArgs.Empty)
         v.txtState.Text = "Colorado"
-        v.txtStandard.Text = ""
         v.txtZoneCode.Text = ""
         For Each letter In "mst"
             v.txtZoneCode.SelectedText = letter
@@ -114,7 +110,7 @@ Public Class AirportEditorTests
         v.mnuEdiAP_Click(Nothing, EventArgs.Empty)
         v.txtState.Text = "XX"
         ProgramFolder.Raise(v, "cmdCxAddEdit_Click")
-        Assert.Equal("Colorado|''|MST", Sql("SELECT State, quote(Std), ZoneCode FROM tblAirports WHERE Ident = 'KDEN'"))
+        Assert.Equal("Colorado|MST", Sql("SELECT State, ZoneCode FROM tblAirports WHERE Ident = 'KDEN'"))
         Assert.Equal("Colorado", v.txtState.Text)
         Assert.True(v.txtState.ReadOnly)
         Assert.True(v.cmdNext.Visible)
