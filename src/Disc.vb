@@ -34,9 +34,6 @@ Friend Class Disc
         End If
     End Sub
 	
-    ''' <summary>
-    ''' End stops the whole program at once, without raising any form closing events.
-    ''' </summary>
     Private Sub cmdDiscExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDiscExit.Click
         End
     End Sub

@@ -38,9 +38,6 @@ Partial Public Class TripPlanning
         lboPilot.Focus()
     End Sub
 
-    ''' <summary>
-    ''' Storing CheckState keeps the Indeterminate value as well as checked and unchecked.
-    ''' </summary>
     Private Sub chkPlanCat_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkPlanCat.CheckStateChanged
         PDefCat(Leg) = chkPlanCat.CheckState
         cmdSelFBOok.Focus()

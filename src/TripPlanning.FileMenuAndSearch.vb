@@ -440,9 +440,6 @@ SkipUp:
 
 		ProgramExit()
 	End Sub
-    ''' <summary>
-    ''' End stops the application at once, and form closing events are not raised.
-    ''' </summary>
     Private Sub ProgramExit()
         End
     End Sub

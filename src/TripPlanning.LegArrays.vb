@@ -2,17 +2,9 @@ Imports ADODB
 Imports VB = Microsoft.VisualBasic
 Partial Public Class TripPlanning
 	Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' Every leg array below is declared with upper bound 25, so each holds 26 slots (0 to 25). One
-    ''' leg index up to 25 is valid in all of them, and 26 throws IndexOutOfRangeException.
-    ''' </summary>
     Dim DepZone(25) As Object
     Dim DestZone(25) As Object
     Dim T_L(25) As String                        'used in itinerary file to define takeoff and landing
-    ''' <summary>
-    ''' String elements start as Nothing until assigned. VB comparisons and Len treat Nothing like
-    ''' an empty string, but calling a String method on it throws.
-    ''' </summary>
     Dim DepTm(25) As String                      'leg departure time; 1 to 25
     Dim LndTm(25) As String                      'leg landing time; 1 to 25
     Dim LegDate(25) As String                    'leg date; 1 to 25
@@ -40,10 +32,6 @@ Partial Public Class TripPlanning
     Dim DepStdZ(25) As String
     Dim DepDayZ(25) As String
     Dim DepZC(25) As String
-    ''' <summary>
-    ''' Object elements are Nothing until assigned and are resolved late-bound, so reading one
-    ''' before it is set yields Nothing rather than a typed default.
-    ''' </summary>
     Dim DepB11(25) As Object
     Dim DepB22(25) As Object
     Dim DestStdZ(25) As String
@@ -67,10 +55,6 @@ Partial Public Class TripPlanning
     Dim PDefCat(25) As Object
     Dim Comment(25) As String
     Dim Segment(25) As String                    'leg segment string
-    ''' <summary>
-    ''' Upper bound 50 gives 51 slots (0 to 50). All five ID lists are sized alike, and writing an
-    ''' index past 50 in any of them throws.
-    ''' </summary>
     Private alngFBOIDs(50) As Integer 'FBOID array for circular lists
     Private alngCrewHotelIDs(50) As Integer 'Crew hotel circular list array of hotelIDs
     Private alngPaxHotelIDs(50) As Integer 'Pax hotel circular list array of hotelIDs
@@ -83,21 +67,13 @@ Partial Public Class TripPlanning
 		InitializeComponent()
 	End Sub
 	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
-		' Child components are released only on the explicit Dispose path. During finalization
-		' (Disposing False) they may already have been collected.
 		If Disposing Then
 			If Not components Is Nothing Then
 				components.Dispose()
 			End If
 		End If
-		' Base disposal runs on both paths and comes last, so the form's own resources are
-		' released after its components.
 		MyBase.Dispose(Disposing)
 	End Sub
-    ''' <summary>
-    ''' Assigning a WithEvents field attaches its Handles methods. Assigning another control moves
-    ''' them, and assigning Nothing detaches them.
-    ''' </summary>
     Public WithEvents cmdACCancel As System.Windows.Forms.Button
     Public WithEvents cmdACSelect As System.Windows.Forms.Button
     Public WithEvents flbQPAircraft As Microsoft.VisualBasic.Compatibility.VB6.FileListBox

@@ -70,8 +70,6 @@ Partial Public Class TripPlanning
         frameACChange.Visible = False
         frameTaxiDefault.Visible = False
         frameLegComments.Visible = False
-        ' Str reserves a leading place for the sign, so a positive number is shown with a space
-        ' before it.
         framePlanning.Text = "Leg # " & Str(Leg)
         cmdEnterComments.Visible = True
         cmdEnterComments.Enabled = False

@@ -177,9 +177,6 @@ Partial Public Class TripPlanning 'Trip Planning
         End If
     End Sub
 
-    ''' <summary>
-    ''' End stops the program at once, without running the form's closing events.
-    ''' </summary>
     Private Sub btnExitQP1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExitQP1.Click
         End
     End Sub
