@@ -9,28 +9,28 @@ Friend Class QPRoutes
     ''' </summary>
     Dim Url As String, Route As String, Etop_min As String = 90, Eng_out_spd As String = 360
     Private Sub QPRoutes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = progName
-        Me.Location = loc
+        Me.Text = ProgName
+        Me.Location = Loc
         btnDisplayRoute.Enabled = False
 
         'Display buttons for legs based on MapLeg number
         If (MapLeg = 1 And NumLegs = 1) Then
-            ' Visible reads 0 as False and -1 as True. A single leg hides both buttons, the first
-            ' of several hides only Prev, and the last hides only Next.
-            btnPrev.Visible = 0
-            btnNext.Visible = 0
+            ' A single leg hides both buttons, the first of several hides only Prev, and the last
+            ' hides only Next.
+            btnPrev.Visible = False
+            btnNext.Visible = False
         End If
         If (MapLeg > 1 And MapLeg < NumLegs) Then
-            btnPrev.Visible = -1
-            btnNext.Visible = -1
+            btnPrev.Visible = True
+            btnNext.Visible = True
         End If
         If (MapLeg > 1 And MapLeg = NumLegs) Then
-            btnPrev.Visible = -1
-            btnNext.Visible = 0
+            btnPrev.Visible = True
+            btnNext.Visible = False
         End If
         If (MapLeg = 1 And NumLegs > 1) Then
-            btnPrev.Visible = 0
-            btnNext.Visible = -1
+            btnPrev.Visible = False
+            btnNext.Visible = True
         End If
         DisplayRoute()
     End Sub
@@ -95,9 +95,9 @@ skip:
     End Function
 
     Private Sub btnReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturn.Click
-        ' Saved so a form that reads loc, as Load does here, opens at this position.
-        loc = Me.Location
-        formposition()
+        ' Saved so a form that reads Loc, as Load does here, opens at this position.
+        Loc = Me.Location
+        FormPosition()
         TripPlanning.Show()
         Me.Close()
     End Sub
@@ -138,20 +138,20 @@ skip:
         ' Prev shows only when an earlier leg exists, so MapLeg stays at 1 or more.
         MapLeg = MapLeg - 1
         If (MapLeg = 1 And NumLegs = 1) Then
-            btnPrev.Visible = 0
-            btnNext.Visible = 0
+            btnPrev.Visible = False
+            btnNext.Visible = False
         End If
         If (MapLeg > 1 And MapLeg < NumLegs) Then
-            btnPrev.Visible = -1
-            btnNext.Visible = -1
+            btnPrev.Visible = True
+            btnNext.Visible = True
         End If
         If (MapLeg > 1 And MapLeg = NumLegs) Then
-            btnPrev.Visible = -1
-            btnNext.Visible = 0
+            btnPrev.Visible = True
+            btnNext.Visible = False
         End If
         If (MapLeg = 1 And NumLegs > 1) Then
-            btnPrev.Visible = 0
-            btnNext.Visible = -1
+            btnPrev.Visible = False
+            btnNext.Visible = True
         End If
         Route = DepId(MapLeg) + "-" + DestId(MapLeg)
         Label2.Text = Route
@@ -161,20 +161,20 @@ skip:
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         MapLeg = MapLeg + 1
         If (MapLeg = 1 And NumLegs = 1) Then
-            btnPrev.Visible = 0
-            btnNext.Visible = 0
+            btnPrev.Visible = False
+            btnNext.Visible = False
         End If
         If (MapLeg > 1 And MapLeg < NumLegs) Then
-            btnPrev.Visible = -1
-            btnNext.Visible = -1
+            btnPrev.Visible = True
+            btnNext.Visible = True
         End If
         If (MapLeg > 1 And MapLeg = NumLegs) Then
-            btnPrev.Visible = -1
-            btnNext.Visible = 0
+            btnPrev.Visible = True
+            btnNext.Visible = False
         End If
         If (MapLeg = 1 And NumLegs > 1) Then
-            btnPrev.Visible = 0
-            btnNext.Visible = -1
+            btnPrev.Visible = False
+            btnNext.Visible = True
         End If
         Route = DepId(MapLeg) + "-" + DestId(MapLeg)
         Label2.Text = Route

@@ -445,7 +445,7 @@ EventExitSub:
 
             If Leg = 1 Then
                 DisablePln()
-                Label27.visible  = false
+                Label27.Visible = False
 
                 ' Only the first leg offers the FBO selection frame, and only when FBOFound is
                 ' "True". It was reset to "False" when the ID box was entered.
@@ -472,7 +472,7 @@ EventExitSub:
             Else
                 ' Later legs skip FBO selection and move straight to the destination ID.
                 Clearcbos()
-                label27.visible  = true
+                Label27.Visible = True
                 txtDepID.Enabled = False
                 txtDepCity.Enabled = False
                 txtDestID.Enabled = True

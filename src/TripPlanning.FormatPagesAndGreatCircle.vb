@@ -346,12 +346,12 @@ Partial Public Class TripPlanning
 			GoTo DeviateLoc
 		End If
 Standard: 
-		zz1 = Val(DepStdZ(Leg))
+		ZZ1 = Val(DepStdZ(Leg))
 		GoTo TZChecked
 DeviateLoc: 
-		zz1 = Val(DepDayZ(Leg))
+		ZZ1 = Val(DepDayZ(Leg))
 TZChecked: 
-		DepZone(Leg) = zz1
+		DepZone(Leg) = ZZ1
 	End Sub
 	Public Sub DestTZ()
 		If Val(LegDt(Leg)) = Val(DestB11(Leg)) Or Val(LegDt(Leg)) = Val(DestB22(Leg)) Then
@@ -368,12 +368,12 @@ TZChecked:
 			GoTo DeviateLoc
 		End If
 Standard: 
-		zz1 = Val(DestStdZ(Leg))
+		ZZ1 = Val(DestStdZ(Leg))
 		GoTo TZChecked
 DeviateLoc: 
-		zz1 = Val(DestDayZ(Leg))
+		ZZ1 = Val(DestDayZ(Leg))
 TZChecked: 
-		DestZone(Leg) = zz1
+		DestZone(Leg) = ZZ1
 	End Sub
 	Public Sub GCComp1()
 		Dim J, Sign As Object

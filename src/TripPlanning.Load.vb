@@ -23,7 +23,7 @@ Partial Public Class TripPlanning
             With rsAirports
                 ' A keyset cursor with pessimistic locking: a record is locked from the moment it
                 ' is edited until the update is written.
-                .Open(strSQL, cn, CType(ADODB.CursorTypeEnum.adOpenKeyset, ADODB.CursorTypeEnum), CType(ADODB.LockTypeEnum.adLockPessimistic, ADODB.LockTypeEnum), ADODB.CommandTypeEnum.adCmdText)
+                .Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic, ADODB.CommandTypeEnum.adCmdText)
             End With
         Catch e As Exception
             MessageBox.Show(e.Message)

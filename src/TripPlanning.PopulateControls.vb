@@ -56,33 +56,33 @@ Partial Public Class TripPlanning
             ' combo stays empty.
             rsFBOs.MoveLast()
             rsFBOs.MoveFirst()
-            If rsFBOs.recordcount > 0 Then
+            If rsFBOs.RecordCount > 0 Then
                 Do While Not rsFBOs.EOF
                     ' Set the FBOFound variable to true
                     FBOFound = "True"
                     ' Left(value + Space(25), 25) pads or cuts to exactly 25 characters so the
                     ' columns line up in the list; "Acme" becomes "Acme" followed by 21 spaces.
-                    sSQL = Microsoft.VisualBasic.Left(rsFBOs.fields("Name").value + Space(25), 25)
-                    sPhone = Microsoft.VisualBasic.Left(rsFBOs.fields("PhoneNumber").value + Space(25), 25)
-                    sFreq = Microsoft.VisualBasic.Left(rsFBOs.fields("Freq").value + Space(7), 7)
-                    i = rsFBOs.fields("Default").value
+                    sSQL = Microsoft.VisualBasic.Left(rsFBOs.Fields("Name").Value + Space(25), 25)
+                    sPhone = Microsoft.VisualBasic.Left(rsFBOs.Fields("PhoneNumber").Value + Space(25), 25)
+                    sFreq = Microsoft.VisualBasic.Left(rsFBOs.Fields("Freq").Value + Space(7), 7)
+                    i = rsFBOs.Fields("Default").Value
                     ' Each FBO entry is 25 + 1 + 25 + 1 + 7 = 59 characters: name, phone, then
                     ' frequency.
                     sName = sSQL & " " & sPhone & " " & sFreq
-                    If rsFBOs.fields("Default").value = True Then
-                        Me.txtFBOName = rsFBOs.fields("Name").value
-                        Me.txtFBOPhone = rsFBOs.fields("PhoneNumber").value
-                        Me.txtFBOFreq = rsFBOs.fields("Freq").value
+                    If rsFBOs.Fields("Default").Value = True Then
+                        Me.txtFBOName = rsFBOs.Fields("Name").Value
+                        Me.txtFBOPhone = rsFBOs.Fields("PhoneNumber").Value
+                        Me.txtFBOFreq = rsFBOs.Fields("Freq").Value
                         Me.cboFBOs.Items.Add(sName)
                         ' The ID array is indexed by Items.Count after the Add, so it is 1-based:
                         ' combo entry k has its ID at alngFBOIDs(k + 1). The crew hotel, PAX
                         ' hotel, limo and catering ID arrays follow the same rule.
-                        alngFBOIDs(Me.cboFBOs.Items.Count) = rsFBOs.fields("ID").value
+                        alngFBOIDs(Me.cboFBOs.Items.Count) = rsFBOs.Fields("ID").Value
                         intSel = Me.cboFBOs.Items.Count - 1
                         DFBO = sName
                     Else
                         Me.cboFBOs.Items.Add(sName)
-                        alngFBOIDs(Me.cboFBOs.Items.Count) = rsFBOs.fields("ID").value
+                        alngFBOIDs(Me.cboFBOs.Items.Count) = rsFBOs.Fields("ID").Value
                         DFBO = sName
                     End If
                     ' Move to the next record
@@ -185,17 +185,17 @@ Partial Public Class TripPlanning
                 Do While Not rsLimos.EOF
                     ' Set the FBOFound variable to true
                     FBOFound = "True"
-                    strLimo = Microsoft.VisualBasic.Left(rsLimos.fields("Name").value + Space(25), 25)
-                    strLimo1 = Microsoft.VisualBasic.Left(rsLimos.fields("PhoneNumber").value + Space(25), 25)
+                    strLimo = Microsoft.VisualBasic.Left(rsLimos.Fields("Name").Value + Space(25), 25)
+                    strLimo1 = Microsoft.VisualBasic.Left(rsLimos.Fields("PhoneNumber").Value + Space(25), 25)
                     sLimo = strLimo + " " + strLimo1
-                    If rsLimos.fields("Default").value = True Then
+                    If rsLimos.Fields("Default").Value = True Then
                         DLim = sLimo
                         Me.cboLimos.Items.Add(sLimo)
                         intSel = Me.cboLimos.Items.Count - 1
                     Else
                         Me.cboLimos.Items.Add(sLimo)
                     End If
-                    alngLimoIDs(Me.cboLimos.Items.Count) = rsLimos.fields("ID").value
+                    alngLimoIDs(Me.cboLimos.Items.Count) = rsLimos.Fields("ID").Value
                     ' Move to the next record
                     rsLimos.MoveNext()
                 Loop
@@ -223,17 +223,17 @@ Partial Public Class TripPlanning
                 Do While Not rsCatering.EOF
                     ' Set the FBOFound variable to true
                     FBOFound = "True"
-                    sCCompany = Microsoft.VisualBasic.Left(rsCatering.fields("Name").value + Space(25), 25)
-                    sCPhone = Microsoft.VisualBasic.Left(rsCatering.fields("PhoneNumber").value + Space(25), 25)
+                    sCCompany = Microsoft.VisualBasic.Left(rsCatering.Fields("Name").Value + Space(25), 25)
+                    sCPhone = Microsoft.VisualBasic.Left(rsCatering.Fields("PhoneNumber").Value + Space(25), 25)
                     cCompany = sCCompany + " " + sCPhone
-                    If rsCatering.fields("Default").value = True Then
+                    If rsCatering.Fields("Default").Value = True Then
                         DCat = cCompany
                         Me.cboCatering.Items.Add(cCompany)
                         intSel = Me.cboCatering.Items.Count - 1
                     Else
                         Me.cboCatering.Items.Add(cCompany)
                     End If
-                    alngCaterIDs(Me.cboCatering.Items.Count) = rsCatering.fields("ID").value
+                    alngCaterIDs(Me.cboCatering.Items.Count) = rsCatering.Fields("ID").Value
                     ' Move to the next record
                     rsCatering.MoveNext()
                 Loop

@@ -12,10 +12,7 @@ Partial Public Class TripPlanning
 		Dim strSQL As String = "SELECT * FROM tblCrewHotels WHERE ID = " & alngCrewHotelIDs(cboCrewHotels.SelectedIndex + 1)
 		Try
 			With rsTemp0
-				' The ADO constants are a keyset cursor (1), pessimistic locking (2) and text
-				' command (1); the keyset cursor gives a usable RecordCount and lets rows be
-				' updated in place.
-				.Open(strSQL, cn, 1, 2, 1)
+				.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 				.MoveFirst()
 			End With
 		Catch excep As Exception
@@ -32,7 +29,7 @@ Partial Public Class TripPlanning
 			strSQL = "SELECT * FROM tblCrewHotels WHERE AirportID = " & lngAirportID & ""
 			Try
 				With rsTemp1
-					.Open(strSQL, cn, 1, 2, 1)
+					.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 					' On an empty result MoveFirst raises, the Catch swallows it and no defaults
 					' change.
 					.MoveFirst()
@@ -64,7 +61,7 @@ Partial Public Class TripPlanning
 		strSQL = "SELECT * FROM tblPaxHotels WHERE ID = " & alngPaxHotelIDs(cboPaxHotels.SelectedIndex + 1) & ""
 		Try
 			With rsTemp0
-				.Open(strSQL, cn, 1, 2, 1)
+				.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 				.MoveFirst()
 			End With
 		Catch excep As Exception
@@ -78,7 +75,7 @@ Partial Public Class TripPlanning
 			strSQL = "SELECT * FROM tblPaxHotels WHERE AirportID = " & lngAirportID
 			Try
 				With rsTemp1
-					.Open(strSQL, cn, 1, 2, 1)
+					.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 					.MoveFirst()
 					If .RecordCount > 0 Then
 						For I = 1 To .RecordCount
@@ -104,7 +101,7 @@ Partial Public Class TripPlanning
 		strSQL = "SELECT * FROM tblLimos WHERE ID = " & alngLimoIDs(cboLimos.SelectedIndex + 1)
 		Try
 			With rsTemp0
-				.Open(strSQL, cn, 1, 2, 1)
+				.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 				.MoveFirst()
 			End With
 		Catch excep As Exception
@@ -118,7 +115,7 @@ Partial Public Class TripPlanning
 			strSQL = "SELECT * FROM tblLimos WHERE AirportID = " & lngAirportID
 			Try
 				With rsTemp1
-					.Open(strSQL, cn, 1, 2, 1)
+					.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 					.MoveFirst()
 					If .RecordCount > 0 Then
 						For I = 1 To .RecordCount
@@ -144,7 +141,7 @@ Partial Public Class TripPlanning
 		strSQL = "SELECT * FROM tblCatering WHERE ID = " & alngCaterIDs(cboCatering.SelectedIndex + 1)
 		Try
 			With rsTemp0
-				.Open(strSQL, cn, 1, 2, 1)
+				.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 				.MoveFirst()
 			End With
 		Catch excep As Exception
@@ -158,7 +155,7 @@ Partial Public Class TripPlanning
 			strSQL = "SELECT * FROM tblCatering WHERE AirportID = " & lngAirportID
 			Try
 				With rsTemp1
-					.Open(strSQL, cn, 1, 2, 1)
+					.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 					.MoveFirst()
 					If .RecordCount > 0 Then
 						For I = 1 To .RecordCount
@@ -182,7 +179,7 @@ Partial Public Class TripPlanning
 		Dim strSQL As String = "SELECT * FROM tblAirports ORDER by City"
 		Try
 			With rsAirports
-				.Open(strSQL, cn, 1, 2, 1)
+				.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 			End With
 			' Because rows are ordered by City, this lands on the first city at or after the typed
 			' text, so a partial entry like "Bos" reaches "Boston". An apostrophe is doubled, as the
@@ -225,7 +222,7 @@ Partial Public Class TripPlanning
 		With rsAirports
 			' The Open is outside the Try, so a failed open reaches the caller rather than setting
 			' "Not Found".
-			.Open(strSQL, cn, 1, 2, 1)
+			.Open(strSQL, cn, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdText)
 		End With
 		Try
 			rsAirports.Find("Ident = '" & DepDestID & "'")

@@ -239,7 +239,7 @@ Partial Friend Class View
                 End If
                 'set controls
                 'add FBO to cboFBOs
-                If rsFBOs.Fields("Default").value = True Then
+                If rsFBOs.Fields("Default").Value = True Then
                     txtFBOName.Text = Microsoft.VisualBasic.Left(rsFBOs.Fields("Name").Value + Space(25), 25)
                     txtFBOPhone.Text = Microsoft.VisualBasic.Left(rsFBOs.Fields("PhoneNumber").Value + Space(25), 25)
                     txtFBOFreq.Text = Microsoft.VisualBasic.Left(rsFBOs.Fields("Freq").Value + Space(10), 7)
@@ -299,7 +299,7 @@ Partial Friend Class View
                     rsCrewHotels.Fields("Default").Value = True
                 End If
                 'add Crew Hotel to cboCrewHotels
-                If rsCrewHotels.Fields("Default").value = True Then
+                If rsCrewHotels.Fields("Default").Value = True Then
                     txtCHotelName.Text = Microsoft.VisualBasic.Left(rsCrewHotels.Fields("Name").Value + Space(25), 25)
                     txtCHotelPhone.Text = Microsoft.VisualBasic.Left(rsCrewHotels.Fields("PhoneNumber").Value + Space(25), 25)
                     cboCrewHotels.Items.Add(strCrewHotel)
@@ -353,7 +353,7 @@ Partial Friend Class View
                     rsPaxHotels.Fields("Default").Value = True
                 End If
                 'add Pax Hotel to cboPaxHotels
-                If rsPaxHotels.Fields("Default").value = True Then
+                If rsPaxHotels.Fields("Default").Value = True Then
                     txtPHotelName.Text = Microsoft.VisualBasic.Left(rsPaxHotels.Fields("Name").Value + Space(25), 25)
                     txtPHotelPhone.Text = Microsoft.VisualBasic.Left(rsPaxHotels.Fields("PhoneNumber").Value + Space(25), 25)
                     cboPaxHotels.Items.Add(strPaxHotel)
@@ -408,7 +408,7 @@ Partial Friend Class View
                 End If
 
                 'add Limo to cboLimos
-                If rsLimos.Fields("Default").value = True Then
+                If rsLimos.Fields("Default").Value = True Then
                     txtLimoName.Text = Microsoft.VisualBasic.Left(rsLimos.Fields("Name").Value + Space(25), 25)
                     txtLimoPhone.Text = Microsoft.VisualBasic.Left(rsLimos.Fields("PhoneNumber").Value + Space(25), 25)
                     cboLimos.Items.Add(strLimo)
@@ -463,7 +463,7 @@ Partial Friend Class View
                 End If
 
                 'add Catering to cboCatering
-                If rsCatering.Fields("Default").value = True Then
+                If rsCatering.Fields("Default").Value = True Then
                     txtCatName.Text = Microsoft.VisualBasic.Left(rsCatering.Fields("Name").Value + Space(25), 25)
                     txtCatPhone.Text = Microsoft.VisualBasic.Left(rsCatering.Fields("PhoneNumber").Value + Space(25), 25)
                     cboCatering.Items.Add(strCat)

@@ -38,8 +38,8 @@ Partial Friend Class View
 	End Sub
 	
 	Private Sub cmdSave_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmdSave.Click
-		' Clearing AddAirPort marks that no airport add is in progress while the edit is saved.
-		AddAirPort = ""
+		' Clearing AddAirport marks that no airport add is in progress while the edit is saved.
+		AddAirport = ""
 		
 		DataLocked()
         rsAirports.Fields("Ident").Value = txtIdentifier.Text 'put edited data into the fields
@@ -275,7 +275,7 @@ Partial Friend Class View
     ''' again.
     ''' </summary>
     Public Sub mnuFilAddAP_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles mnuFilAddAP.Click
-        AddAirPort = "Add"
+        AddAirport = "Add"
         ClearControls()
         mnuFilAddAP.Enabled = False
         cmdPrevious.Visible = False
