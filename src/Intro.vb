@@ -10,7 +10,6 @@ Friend Class Intro
 	Dim Da, Mo, Yr, ExpNum As Short
     Dim FirstUse, NewFirstUse, Demo As String
     Private Sub Intro_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim Yr As String = CStr(DateAndTime.Year(CDate(Strings.Left(CStr(Today), 10))))
         Demo = ""
         ' Fields are read in fixed file order; a file with fewer than eleven fields makes Input
         ' fail past end of file.
@@ -32,7 +31,7 @@ Friend Class Intro
         lblCityState.Text = QPCity
         lblPhone.Text = "PH: " & QPPhone
         lblEmail.Text = Email
-        Label1.Text = ("copyright 1989-" & Yr)
+        Label1.Text = ("copyright 1989-" & Year(Today))
         IntroLabel1.Text = ProgName
     End Sub
     Private Sub IntroTimer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles IntroTimer.Tick

@@ -60,7 +60,7 @@ Module WebStub
         context.Response.Close()
     End Sub
 
-    ' TZONES.DAT as Module1.Main and QPHelp.LoadTZ read it, one field a line: N1 name, N2 company,
+    ' TZONES.DAT as Globals.Main and QPHelp.LoadTZ read it, one field a line: N1 name, N2 company,
     ' N3 email, N4 issue date, N5 empty, expiry (MM-DD-YYYY, a year ahead), PR1..PR3 empty (the
     ' program uses neither), zone count, then per zone its code and the daylight start and end as
     ' M.DD. A zone without daylight gets 13.00 and 0.00: DepTZ/DestTZ then read every date as

@@ -25,7 +25,7 @@ Friend Module ProgramFolder
     End Sub
 
     ''' <summary>Starts the program as the user does (splash, disclaimer Yes) and returns the planner; fresh puts the
-    ''' program folder back first, and the comments the last test left in Module1 are cleared.</summary>
+    ''' program folder back first, and the comments the last test left in Globals are cleared.</summary>
     Function StartPlanner(Optional fresh As Boolean = True) As TripPlanning
         Dim forms = PritaDex.My.MyProject.Forms
         If fresh Then Reset() Else forms.TripPlanning = Nothing : forms.Disc = Nothing : forms.Intro = Nothing

@@ -1,4 +1,4 @@
-Module Module1
+Module Globals
 
     Public IDD
     Public Airport As String

@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On 
-Module Module3
+Module SunriseSunset
     Public Sub QPSunn()
         Dim Rtime, Stime, Tzc, Span As Object
         Dim Zzdgree As String

@@ -1,4 +1,4 @@
-Module Module2
+Module DateRollover
     Public DT As Object, HC As String
     Sub QPDTSUB()
 
