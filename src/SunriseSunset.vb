@@ -8,7 +8,7 @@ Module SunriseSunset
         Dim Zt, Lpr, Fnxt, Fnx2 As Object
         Dim Sun, Sunsm, Zzdigreestr, Zzminstr As String
         Dim Ylong, Hr, Hs As Object
-        Dim Zztyl, Mmnth As String
+        Dim Zztyl, CurDay As String
         Dim Lz As Object
         Dim YYr As String
         Dim Oby, Ylat As Object
@@ -16,17 +16,17 @@ Module SunriseSunset
         Dim Lrise, Lset, Qrise, Qset As Object
         Dim Rat As String
         Dim Mrise, Mset As Object
-        Dim Zzmin, Wdname As String
+        Dim Zzmin, CurMonth As String
         Dim Fnm As Object = Int(CDbl(s1))
         ' Adding 0.005 keeps binary rounding from losing a day, e.g. 3.07 gives 7, not 6.
         Lz = Int((s1 - Fnm + 0.005) * 100) 'decimal value
-        Wdname = Left(DateString, 2)
-        Mmnth = Mid(DateString, 4, 2)
+        CurMonth = Left(DateString, 2)
+        CurDay = Mid(DateString, 4, 2)
         YYr = Right(DateString, 4)
         Oby = Val(YYr)
         ' DateString is month-day-year, so Span is today as month.day, matching s1. An earlier
         ' date moves to next year, which only changes the leap-day term Kf.
-        Span = Val(Wdname & "." & Mmnth)
+        Span = Val(CurMonth & "." & CurDay)
         If s1 >= Span Then
         Else
             Oby = Oby + 1

@@ -116,7 +116,7 @@ Partial Public Class TripPlanning
         Msg = ""
         frameACChange.Visible = False
         If NumLegs > 0 Then
-            Msg = "All legs in the present Quick Plan will change." & Chr(10)
+            Msg = "All legs in the present Quick Plan will change." & vbLf
             Msg = Msg & "  Do you wish to continue ... ?    "
             ' DefaultButton2 makes No the default, so pressing Enter keeps the current plan.
             R = MsgBox(Msg, MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "Continue ... ??")

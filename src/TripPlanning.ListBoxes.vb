@@ -54,9 +54,9 @@ Partial Public Class TripPlanning
             Dim i As Short
             ' The copy always starts with a line break, so the text passed to Clipboard.SetText is
             ' never empty. SetText throws on an empty string.
-            ContentCopy = Chr(13) & Chr(10)
+            ContentCopy = vbCrLf
             For i = 0 To lboPilot.Items.Count - 1
-                If (lboPilot.GetSelected(i) = True) Then ContentCopy = ContentCopy & VB6.GetItemString(lboPilot, i) & Chr(13) & Chr(10)
+                If (lboPilot.GetSelected(i) = True) Then ContentCopy = ContentCopy & VB6.GetItemString(lboPilot, i) & vbCrLf
             Next i
             My.Computer.Clipboard.Clear()
             My.Computer.Clipboard.SetText(ContentCopy)
@@ -123,9 +123,9 @@ Partial Public Class TripPlanning
 
             Dim ContentCopy As String
             Dim i As Short
-            ContentCopy = Chr(13) & Chr(10)
+            ContentCopy = vbCrLf
             For i = 0 To lboQP.Items.Count - 1
-                If (lboQP.GetSelected(i) = True) Then ContentCopy = ContentCopy & VB6.GetItemString(lboQP, i) & Chr(13) & Chr(10)
+                If (lboQP.GetSelected(i) = True) Then ContentCopy = ContentCopy & VB6.GetItemString(lboQP, i) & vbCrLf
             Next i
             My.Computer.Clipboard.Clear()
             My.Computer.Clipboard.SetText(ContentCopy)
@@ -186,9 +186,9 @@ Partial Public Class TripPlanning
         If KeyAscii = 3 Or KeyAscii = 9 Then
             Dim ContentCopy As String
             Dim i As Short
-            ContentCopy = Chr(13) & Chr(10)
+            ContentCopy = vbCrLf
             For i = 0 To lboSummary.Items.Count - 1
-                If (lboSummary.GetSelected(i) = True) Then ContentCopy = ContentCopy & VB6.GetItemString(lboSummary, i) & Chr(13) & Chr(10)
+                If (lboSummary.GetSelected(i) = True) Then ContentCopy = ContentCopy & VB6.GetItemString(lboSummary, i) & vbCrLf
             Next i
             My.Computer.Clipboard.Clear()
             My.Computer.Clipboard.SetText(ContentCopy)

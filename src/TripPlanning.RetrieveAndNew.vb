@@ -232,7 +232,7 @@ Partial Public Class TripPlanning
         ' closes.
         cmdContinuePlanning.Enabled = False
         cmdExitQP.Enabled = False
-        Errormssg = "The file you have selected is for an earlier version of PritaDex. " & Chr(10)
+        Errormssg = "The file you have selected is for an earlier version of PritaDex. " & vbLf
         Errormssg = Errormssg & "You may erase this file by selecting <File>, then <Delete>."
         MsgBox(Errormssg, , "Sorry!")
         cmdContinuePlanning.Enabled = True
