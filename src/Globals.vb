@@ -38,7 +38,7 @@ Module Globals
     Public CopyrightDate As String
     Public TS(100) As Object, FF(100) As Object, ZC(48) As String, B1(48) As Object, B2(48) As Object, NumPoints As Short
     Public Loc, ZZ1, Sunleg
-    Public Sunrise As String, Sunset As String, AAAA1 As String, AAAA2 As String, Latt As String
+    Public Sunrise As String, Sunset As String, PadHour As String, PadMinute As String, Latt As String
     Public Lonn As String, NetConnection As String
 
     ''' <summary>

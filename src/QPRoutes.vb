@@ -36,16 +36,16 @@ Friend Class QPRoutes
     End Sub
 
     Private Sub btnDisplayRoute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplayRoute.Click
-        Dim dummy As Integer
+        Dim EngOutSpeed As Integer
         ' Non-numeric text becomes 0 so it fails the range test. Assigning to the Integer rounds,
         ' so "250.7" is written back as 251.
         If IsNumeric(txtEngOut.Text) Then
-            dummy = txtEngOut.Text
+            EngOutSpeed = txtEngOut.Text
         Else
-            dummy = 0
+            EngOutSpeed = 0
         End If
-        If dummy >= 200 And dummy <= 600 Then
-            txtEngOut.Text = dummy
+        If EngOutSpeed >= 200 And EngOutSpeed <= 600 Then
+            txtEngOut.Text = EngOutSpeed
         Else
             ' Out-of-range input is reset to 360 and the map is not redrawn.
             Beep()

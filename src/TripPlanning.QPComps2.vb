@@ -11,21 +11,21 @@ Partial Public Class TripPlanning
     ''' difference.
     ''' </summary>
     Sub QPComps2()
-        Dim DummyA As String
+        Dim MinuteText As String
         Dim ARINT, ALM As Object
         Dim Landing As String
-        Dim Dummy2, Dummy1 As Object
+        Dim ArrHours, TaxiHours As Object
         Dim A10 As String
-        Dim Hr, Hr2, Mn, TZDifference As Object
+        Dim Hr, Hr2, Mn, DepHours As Object
         Dim TakeOff As String
         Dim DifAR As Object
         Dim DIF, TZNEXT As Object
         Dim ZDEP, ZDEST As Object
-        Dim Dummy3, DUMMY4 As Object
+        Dim DepZulu, ArrZulu As Object
         DifAR = 0
         ' Taxi minutes as hours, cut to four decimals, e.g. 15 becomes 0.25. It is added to the
         ' en-route time ET.
-        Dummy1 = Int(Val(Taxi) / 60 * 10000) / 10000
+        TaxiHours = Int(Val(Taxi) / 60 * 10000) / 10000
         HC = ""
         ZDEP = DepZone(Leg)
         ZDEST = DestZone(Leg)
@@ -43,29 +43,29 @@ Partial Public Class TripPlanning
             Hr = Val(TakeOff) / 100
             Hr2 = Int(Hr)
             Mn = (Hr - Hr2) * 100 / 60
-            TZDifference = Hr2 + Mn
-            Dummy2 = TZDifference - ZDEP + ET + ZDEST + Dummy1
-            DIF = Dummy2 - Int(Dummy2)
+            DepHours = Hr2 + Mn
+            ArrHours = DepHours - ZDEP + ET + ZDEST + TaxiHours
+            DIF = ArrHours - Int(ArrHours)
             ' A fraction of 0.984 hour or more goes to the next whole hour, so the minutes worked
             ' out below can never round to 60.
-            If DIF >= 0.984 Then Dummy2 = Int(Dummy2) + 1
+            If DIF >= 0.984 Then ArrHours = Int(ArrHours) + 1
 
             ' Brings the arrival into 0 to 24 and records how many days it moved, e.g. 26.5
             ' becomes 2.5 with "+D ".
-            If Dummy2 >= 48 Then
-                Dummy2 = Dummy2 - 48
+            If ArrHours >= 48 Then
+                ArrHours = ArrHours - 48
                 SumDestCh(Leg) = " 2 DAYS HENCE !"
                 PilotDestCh(Leg) = "+2D"
-            ElseIf Dummy2 >= 24 Then
-                Dummy2 = Dummy2 - 24
+            ElseIf ArrHours >= 24 Then
+                ArrHours = ArrHours - 24
                 SumDestCh(Leg) = " NEXT DAY !"
                 PilotDestCh(Leg) = "+D "
-            ElseIf Dummy2 <= -24 Then
-                Dummy2 = Dummy2 + 48
+            ElseIf ArrHours <= -24 Then
+                ArrHours = ArrHours + 48
                 SumDestCh(Leg) = " 2 DAYS PRIOR !"
                 PilotDestCh(Leg) = "-2D"
-            ElseIf Dummy2 < 0 Then
-                Dummy2 = Dummy2 + 24
+            ElseIf ArrHours < 0 Then
+                ArrHours = ArrHours + 24
                 SumDestCh(Leg) = " PREVIOUS DAY !"
                 PilotDestCh(Leg) = "-D "
             End If
@@ -84,22 +84,22 @@ Partial Public Class TripPlanning
             LegDt(Leg) = LTrim(Str(DT))
             ' From 2.0 on, the destination zone is read again through DestTZ and the arrival is
             ' worked out once more with it.
-            If Dummy2 < 2 Then Exit Do
+            If ArrHours < 2 Then Exit Do
             DestTZ()
             ZDEST = DestZone(Leg)
         Loop
         HC = ""
         TZNEXT = ZDEST - ZDEP
-        ARINT = Int(Dummy2)
+        ARINT = Int(ArrHours)
         ' Hours and rounded minutes, e.g. 9.75 gives 9 and 45.
-        ALM = Int((Dummy2 - ARINT) * 60 + 0.5)
+        ALM = Int((ArrHours - ARINT) * 60 + 0.5)
         A1 = Str(ARINT)
-        DummyA = Str(ALM)
-        AAAA1 = A1
-        AAAA2 = DummyA
+        MinuteText = Str(ALM)
+        PadHour = A1
+        PadMinute = MinuteText
         A1Sub()
-        A1 = AAAA1
-        DummyA = LTrim(AAAA2)
+        A1 = PadHour
+        MinuteText = LTrim(PadMinute)
         GoTo ERR1
 2020:
         Do
@@ -109,33 +109,33 @@ Partial Public Class TripPlanning
             Hr = Val(Landing) / 100
             Hr2 = Int(Hr)
             Mn = (Hr - Hr2) * 100 / 60
-            Dummy2 = Hr2 + Mn
-            TZDifference = Dummy2 + ZDEP - ET - ZDEST - Dummy1
-            DIF = TZDifference - Int(TZDifference)
-            If DIF >= 0.984 Then TZDifference = Int(TZDifference) + 1
-            If TZDifference <= -24 Then
-                TZDifference = TZDifference + 48
+            ArrHours = Hr2 + Mn
+            DepHours = ArrHours + ZDEP - ET - ZDEST - TaxiHours
+            DIF = DepHours - Int(DepHours)
+            If DIF >= 0.984 Then DepHours = Int(DepHours) + 1
+            If DepHours <= -24 Then
+                DepHours = DepHours + 48
                 SumDepCh(Leg) = " 2 DAYS PRIOR !"
                 PilotDepCh(Leg) = "-2D"
-            ElseIf (TZDifference < 0) Then
-                TZDifference = TZDifference + 24
+            ElseIf (DepHours < 0) Then
+                DepHours = DepHours + 24
                 SumDepCh(Leg) = " PREVIOUS DAY !"
                 PilotDepCh(Leg) = "-D "
-            ElseIf TZDifference >= 24 Then
-                TZDifference = TZDifference - 24
+            ElseIf DepHours >= 24 Then
+                DepHours = DepHours - 24
                 SumDepCh(Leg) = " NEXT DAY !"
                 PilotDepCh(Leg) = "+D "
             End If
             If HC = "+" Then
-                If (DifAR >= 2300) And (TZDifference >= 0) Then
+                If (DifAR >= 2300) And (DepHours >= 0) Then
                     DT = DT + 0.01 : QPDTSUB() : Exit Do
-                ElseIf (DifAR < 100) And (TZDifference >= 2300) Then
+                ElseIf (DifAR < 100) And (DepHours >= 2300) Then
                     DT = DT - 0.01 : QPDTSUB() : Exit Do
                 End If
                 Exit Do
             End If
             ' Keeps this pass's departure time for the check above on the next pass.
-            DifAR = TZDifference
+            DifAR = DepHours
             ' Only an earlier day changes the date here. A later day is just marked.
             If (PilotDepCh(Leg) <> "-D ") And (PilotDepCh(Leg) <> "-2D") Then Exit Do
             If PilotDepCh(Leg) = "-D " Then DT = DT - 0.01 : GoTo 19
@@ -148,92 +148,92 @@ Partial Public Class TripPlanning
         Loop
         HC = ""
         TZNEXT = ZDEST - ZDEP
-        ARINT = Int(TZDifference)
-        ALM = Int((TZDifference - ARINT) * 60 + 0.5)
+        ARINT = Int(DepHours)
+        ALM = Int((DepHours - ARINT) * 60 + 0.5)
         A1 = Str(ARINT)
-        DummyA = Str(ALM)
-        AAAA1 = A1
-        AAAA2 = DummyA
+        MinuteText = Str(ALM)
+        PadHour = A1
+        PadMinute = MinuteText
         A1Sub()
-        A1 = AAAA1
-        DummyA = LTrim(AAAA2)
+        A1 = PadHour
+        MinuteText = LTrim(PadMinute)
         GoTo ERR2
 ERR1:
-        Landing = A1 + DummyA
+        Landing = A1 + MinuteText
         Landing = LTrim(Landing)
         GoTo ERR3
 ERR2:
-        TakeOff = A1 + VB.Right(DummyA, 2)
+        TakeOff = A1 + VB.Right(MinuteText, 2)
         TakeOff = LTrim(TakeOff)
 ERR3:
         ' ETDZ is the departure time less the departure zone. The wraps below bring it back into 0
         ' to 24 without marking a day.
-        Dummy3 = TZDifference - ZDEP
-        DIF = Dummy3 - Int(Dummy3)
+        DepZulu = DepHours - ZDEP
+        DIF = DepZulu - Int(DepZulu)
         If DIF >= 0.984 Then
-            Dummy3 = Int(Dummy3) + 1
+            DepZulu = Int(DepZulu) + 1
         End If
-        If Dummy3 >= 48 Then
-            Dummy3 = Dummy3 - 48
-        ElseIf Dummy3 >= 24 Then
-            Dummy3 = Dummy3 - 24
+        If DepZulu >= 48 Then
+            DepZulu = DepZulu - 48
+        ElseIf DepZulu >= 24 Then
+            DepZulu = DepZulu - 24
         End If
-        If Dummy3 <= -24 Then
-            Dummy3 = Dummy3 + 48
-        ElseIf Dummy3 < 0 Then
-            Dummy3 = Dummy3 + 24
+        If DepZulu <= -24 Then
+            DepZulu = DepZulu + 48
+        ElseIf DepZulu < 0 Then
+            DepZulu = DepZulu + 24
         End If
-        ARINT = Int(Dummy3)
+        ARINT = Int(DepZulu)
         A1 = Str(ARINT)
-        ALM = Int((Dummy3 - ARINT) * 60 + 0.5)
-        DummyA = Str(ALM)
-        AAAA1 = A1
-        AAAA2 = DummyA
+        ALM = Int((DepZulu - ARINT) * 60 + 0.5)
+        MinuteText = Str(ALM)
+        PadHour = A1
+        PadMinute = MinuteText
         A1Sub()
-        A1 = AAAA1
-        DummyA = LTrim(AAAA2)
+        A1 = PadHour
+        MinuteText = LTrim(PadMinute)
         Dim A30 As String
         Dim A20 As String
-        A20 = A1 & VB.Right(DummyA, 2)
+        A20 = A1 & VB.Right(MinuteText, 2)
         A20 = LTrim(A20)
         ' The arrival zone time is the departure zone time plus the en-route time and taxi.
-        DUMMY4 = TZDifference - ZDEP + ET + Dummy1
-        DIF = DUMMY4 - Int(DUMMY4)
+        ArrZulu = DepHours - ZDEP + ET + TaxiHours
+        DIF = ArrZulu - Int(ArrZulu)
         If DIF >= 0.984 Then
-            DUMMY4 = Int(DUMMY4) + 1
+            ArrZulu = Int(ArrZulu) + 1
         End If
-        If DUMMY4 >= 48 Then
-            DUMMY4 = DUMMY4 - 48
-        ElseIf DUMMY4 >= 24 Then
-            DUMMY4 = DUMMY4 - 24
+        If ArrZulu >= 48 Then
+            ArrZulu = ArrZulu - 48
+        ElseIf ArrZulu >= 24 Then
+            ArrZulu = ArrZulu - 24
         End If
-        If DUMMY4 <= -24 Then
-            DUMMY4 = DUMMY4 + 48
-        ElseIf DUMMY4 < 0 Then
-            DUMMY4 = DUMMY4 + 24
+        If ArrZulu <= -24 Then
+            ArrZulu = ArrZulu + 48
+        ElseIf ArrZulu < 0 Then
+            ArrZulu = ArrZulu + 24
         End If
-        ARINT = Int(DUMMY4)
+        ARINT = Int(ArrZulu)
         A1 = Str(ARINT)
-        ALM = Int((DUMMY4 - ARINT) * 60 + 0.5)
-        DummyA = Str(ALM)
-        AAAA1 = A1
-        AAAA2 = DummyA
+        ALM = Int((ArrZulu - ARINT) * 60 + 0.5)
+        MinuteText = Str(ALM)
+        PadHour = A1
+        PadMinute = MinuteText
         A1Sub()
-        A1 = AAAA1
-        DummyA = LTrim(AAAA2)
-        A30 = A1 & VB.Right(DummyA, 2)
+        A1 = PadHour
+        MinuteText = LTrim(PadMinute)
+        A30 = A1 & VB.Right(MinuteText, 2)
         A30 = LTrim(A30)
         ARINT = Int(ET)
         A1 = Str(ARINT)
         ALM = Int((ET - ARINT) * 60 + 0.5)
-        DummyA = Str(ALM)
-        AAAA1 = A1
-        AAAA2 = DummyA
+        MinuteText = Str(ALM)
+        PadHour = A1
+        PadMinute = MinuteText
         A1Sub()
-        A1 = AAAA1
-        DummyA = LTrim(AAAA2)
+        A1 = PadHour
+        MinuteText = LTrim(PadMinute)
         ' En-route time as hours "+" minutes, e.g. 2.5 gives "02+30".
-        A10 = A1 & "+" & VB.Right(DummyA, 2)
+        A10 = A1 & "+" & VB.Right(MinuteText, 2)
         ETDL(Leg) = TakeOff
         ETDZ(Leg) = A20
         ETAL(Leg) = Landing
@@ -253,8 +253,8 @@ ERR3:
     ''' </summary>
     Sub A1Sub()
         Dim A1, A2 As String
-        A1 = AAAA1
-        A2 = AAAA2
+        A1 = PadHour
+        A2 = PadMinute
         If A1 = " 0" Then
             A1 = " 00"
         ElseIf A1 = " 1" Then
@@ -305,7 +305,7 @@ ERR3:
         ElseIf A2 = " 9" Then
             A2 = "09"
         End If
-        AAAA1 = A1
-        AAAA2 = A2
+        PadHour = A1
+        PadMinute = A2
     End Sub
 End Class
