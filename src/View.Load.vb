@@ -8,18 +8,12 @@ Partial Friend Class View
     Public WithEvents Label26 As System.Windows.Forms.Label
 
     Private Sub View_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim tmpConn As ADODB.Connection
-
         Try
-            tmpConn = cn
             cn = New ADODB.Connection
             ' The Jet database file is expected beside the executable.
             cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.DirectoryPath & "\data.mdb;Mode=Read|Write"
             'open connection
             cn.Open()
-            ' The previous connection reference is dropped only after the new connection opens. If
-            ' Open fails, the Catch leaves tmpConn still holding it.
-            tmpConn = Nothing
             rsAirports = New ADODB.Recordset
             ' Airports are browsed in city order.
             strSQL = "SELECT * FROM tblAirports ORDER by city"
