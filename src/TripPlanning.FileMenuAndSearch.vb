@@ -17,8 +17,7 @@ Partial Public Class TripPlanning
         ' The current aircraft is copied here so the saved trailer records which aircraft the plan
         ' was built for.
         QuickPlnSelAC = SelAC
-        ' The name is upper-cased and given ".qp". Output mode replaces any file of that name.
-        ' File number 1 must not already be open when this runs.
+        ' The name is upper-cased and given ".qp".
         FileOpen(1, UCase(txtQPFileName.Text) & ".qp", OpenMode.Output)
 
         ' Each saved plan is this leg count, then 71 fields for every leg, then 8 trailing fields.

@@ -6,17 +6,11 @@ Partial Public Class TripPlanning
 
     Private Sub PilotToDisk()
         Dim a As String, b, c, Y, CallNu As Object
-        ' Today becomes a short-date string in the current culture before being cut to 10
-        ' characters.
         CallNu = Space(15) & "PritaDex (for planning ONLY) - " & VB.Left(Today, 10)
-        ' Str puts a leading space before non-negative numbers and always uses a period as the
-        ' decimal separator.
         Dim R1 As Object = Space(14) & "Total QP Dist.(n.mi.): " & Str(TotQPDist) & " - Total QP Time: " & TotQPTime
         a = "------------------------------------------------------------------------------"
         b = "Leg   Date    Dep/Zone     Wind    Dest/Zone   Fuel Burn  Reserve   Dep  SR/SS"
         c = "      Dist    GMT/Local   Flt.Tm.  GMT/Local             Tot.Req.   Dest SR/SS"
-        ' The path is relative, so the file lands in the current directory, and Output mode
-        ' replaces an existing file. File number 1 must not already be open.
         FileOpen(1, UCase(txtQPFileName.Text) & ".txt", OpenMode.Output, OpenAccess.Default)
         PrintLine(1)
         PrintLine(1)

@@ -11,8 +11,6 @@ Partial Public Class TripPlanning
 		TT = Space(10) & "Total QP Dist.(n.mi.): " & Str(TotQPDist) & " - Total QP Time: " & TotQPTime
 		TT5 = "---------------------------------------------------------------------"
 		
-		' Output mode overwrites any existing file of that name. File number 1 must not already be
-		' open.
 		FileOpen(1, UCase(txtQPFileName.Text) & ".txt", OpenMode.Output)
 		PrintLine(1)
 		PrintLine(1)
